@@ -50,7 +50,7 @@ Public Class frmCrosswordoptions1
 
         a = b & "ǽǼǼǼǼ" & b
 
-        d = New Font(pFC.Families(1), 40, FontStyle.Regular)
+        d = New Font(pFC.Families(1).Name, 40, FontStyle.Regular)
         PreviewBox.Font = d
         PreviewBox.ForeColor = CWColor
         PreviewBox.Text = c & vbCrLf & a & vbCrLf & c

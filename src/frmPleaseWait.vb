@@ -18,6 +18,14 @@ Public Class frmPleaseWait
     ''' lines as fractions of it.
     ''' </summary>
     Dim I As Single
+    ' Inside a Form, Left and Right would bind to its position properties, so these pass the
+    ' string forms through.
+    Private Shadows Function Left(ByVal S As String, ByVal L As Integer) As String
+        Return Strings.Left(S, L)
+    End Function
+    Private Shadows Function Right(ByVal S As String, ByVal L As Integer) As String
+        Return Strings.Right(S, L)
+    End Function
     ''' <summary>
     ''' Escape abandons the build and returns to the title screen. The build runs inside Timer1_Tick
     ''' on the UI thread, so the key can only be handled before the first tick.
@@ -111,7 +119,7 @@ Public Class frmPleaseWait
         ReDim ChosenX(1000)
         Array.Clear(ChosenWSN, 0, ChosenWSN.Length)
         Array.Clear(U, 0, U.Length)
-        WSFont = New Font(pFC.Families(1), 14, FontStyle.Regular)
+        WSFont = New Font(pFC.Families(1).Name, 14, FontStyle.Regular)
         WSFont2 = New Font(PreferredFont, 12, FontStyle.Regular)
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
         frmWorksheetForm.AnswerBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
@@ -194,7 +202,7 @@ Public Class frmPleaseWait
     ''' remain in their positions.
     ''' </summary>
     Private Sub MakeBlackOut()
-        WSFont = New Font(pFC.Families(1), 14, FontStyle.Regular)
+        WSFont = New Font(pFC.Families(1).Name, 14, FontStyle.Regular)
         WSFont2 = New Font(PreferredFont, 12, FontStyle.Regular)
         For X = 1 To TotalWords
             GetWordNumber()
@@ -247,7 +255,7 @@ Public Class frmPleaseWait
     ''' and restart. Each row repeats its word's letters across all 50 columns.
     ''' </summary>
     Private Sub MakePicross()
-        WSFont = New Font(pFC.Families(1), 12, FontStyle.Regular) : WSFont2 = New Font(pFC.Families(1), 12, FontStyle.Bold)
+        WSFont = New Font(pFC.Families(1).Name, 12, FontStyle.Regular) : WSFont2 = New Font(pFC.Families(1).Name, 12, FontStyle.Bold)
         Z = 1
         For Y = 1 To 30
             ' The key shows ChrW(508) for each unfilled cell and ChrW(507) for each filled one.
@@ -303,7 +311,7 @@ Public Class frmPleaseWait
         NewFile = My.Application.Info.DirectoryPath & "\images\hangman.jpg"
         ' The picture is read from images\hangman.jpg next to the executable. Putting it on the
         ' clipboard replaces whatever the user had copied.
-        Dim Current As New Bitmap(NewFile)
+        Dim Current As New Bitmap(NewFile.Replace("\", IO.Path.DirectorySeparatorChar))
         Clipboard.SetDataObject(Current)
         ' Create a DataFormats.Format object to represent the Bitmap format.
         Dim preferredFormat As DataFormats.Format
@@ -550,7 +558,7 @@ Public Class frmPleaseWait
         Dim ERFRF2(), UUU() As Integer
         Dim RD, RE As Integer
         Dim X50() As Boolean
-        Dim ColorinPic As New Bitmap(ColorInFile & ".jpg")
+        Dim ColorinPic As New Bitmap((ColorInFile & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         Clipboard.SetDataObject(ColorinPic)
         ' Create a DataFormats.Format object to represent the Bitmap format.
         Dim preferredFormat As DataFormats.Format
@@ -668,7 +676,7 @@ Public Class frmPleaseWait
         End If
         Dim G2 As System.Drawing.Graphics
         Dim X1 As SizeF
-        WSFont = New Font(pFC.Families(0), F, FontStyle.Regular)
+        WSFont = New Font(pFC.Families(0).Name, F, FontStyle.Regular)
         WSFont2 = New Font(PreferredFont, 12, FontStyle.Bold)
         Dim WSFont3 = New Font(PreferredFont, 12, FontStyle.Bold Or FontStyle.Italic)
         G2 = PictureBox2.CreateGraphics()
@@ -1246,7 +1254,7 @@ Public Class frmPleaseWait
         ' When on, clip art is pasted on both sides of the title. Each paste replaces the
         ' clipboard contents.
         If AutoClipArt = True Then
-            Dim ClipArtPic As New Bitmap(AutoClipArtFile)
+            Dim ClipArtPic As New Bitmap(AutoClipArtFile.Replace("\", IO.Path.DirectorySeparatorChar))
             Clipboard.SetDataObject(ClipArtPic)
             ' Create a DataFormats.Format object to represent the Bitmap format.
             Dim preferredFormat As DataFormats.Format
@@ -1265,7 +1273,7 @@ Public Class frmPleaseWait
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
 
         If AutoClipArt = True Then
-            Dim ClipArtPic As New Bitmap(AutoClipArtFile)
+            Dim ClipArtPic As New Bitmap(AutoClipArtFile.Replace("\", IO.Path.DirectorySeparatorChar))
             Clipboard.SetDataObject(ClipArtPic)
             ' Create a DataFormats.Format object to represent the Bitmap format.
             Dim preferredFormat As DataFormats.Format

@@ -542,7 +542,7 @@ Public Class frmTitle
 
     Private Sub frmTitle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ScreenSize(Me)
-        Me.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\images\ams-title.jpg")
+        Me.BackgroundImage = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "\images\ams-title.jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         lblCopyrightLabel.Text = My.Application.Info.Copyright & " by Joe Ixnoto"
         lblCopyrightLabel.BackColor = Color.Transparent
         lblStarLabel.BackColor = Color.Transparent

@@ -407,15 +407,15 @@ Module modCommonTasks
     End Sub
 
     Public Sub MakeAMFont()
-        ' SizeFont and MakeCodeBank read pFC.Families(1), so both files must load as separate
+        ' SizeFont and MakeCodeBank read pFC.Families(1).Name, so both files must load as separate
         ' families before either is called.
-        pFC.AddFontFile(My.Application.Info.DirectoryPath & "\data\hwfont.ttf")
-        pFC.AddFontFile(My.Application.Info.DirectoryPath & "\data\fntam2.ttf")
+        pFC.AddFontFile((My.Application.Info.DirectoryPath & "\data\hwfont.ttf").Replace("\", IO.Path.DirectorySeparatorChar))
+        pFC.AddFontFile((My.Application.Info.DirectoryPath & "\data\fntam2.ttf").Replace("\", IO.Path.DirectorySeparatorChar))
     End Sub
 
 
     Public Sub SizeFont(ByVal F As Integer)
-        WSFont = New Font(pFC.Families(1), F, FontStyle.Regular)
+        WSFont = New Font(pFC.Families(1).Name, F, FontStyle.Regular)
     End Sub
 
     Public Sub GetWordNumber()
@@ -494,7 +494,7 @@ Start:
         If ActivityNumber <> 8 Then
             With frmWorksheetForm
                 .ActivityBox.SelectionAlignment = HorizontalAlignment.Center
-                Dim CodeFont As Font = New Font(pFC.Families(1), 12, FontStyle.Regular)
+                Dim CodeFont As Font = New Font(pFC.Families(1).Name, 12, FontStyle.Regular)
                 .ActivityBox.SelectionFont = CodeFont
 
                 .ActivityBox.SelectedText = Chr(149)
@@ -589,6 +589,15 @@ Start:
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the control's drawing on the clipboard as a bitmap, for the Paste that follows.
+    ''' </summary>
+    Public Sub FormToClipBoard(ByVal C As System.Windows.Forms.Control)
+        Dim Pic As New Bitmap(C.Width, C.Height)
+        C.DrawToBitmap(Pic, New Rectangle(0, 0, C.Width, C.Height))
+        System.Windows.Forms.Clipboard.SetDataObject(Pic)
+    End Sub
+
     Public Sub MakeRansom(ByVal G As String, ByVal Big As Boolean)
 
         'Procedure to create bubblegram sentence when used
@@ -604,7 +613,7 @@ Start:
             End If
             If My.Computer.FileSystem.FileExists(Lttr) Then
                 'Bitmap hasJPG = Make bitmap of letter file
-                Dim hasJPG As Bitmap = New Bitmap(Lttr)
+                Dim hasJPG As Bitmap = New Bitmap(Lttr.Replace("\", IO.Path.DirectorySeparatorChar))
                 ' The picture is pasted through the clipboard, so whatever the clipboard held
                 ' before is replaced.
                 System.Windows.Forms.Clipboard.SetDataObject(hasJPG)

@@ -17,9 +17,9 @@ Module modLastWordScramble
     If TotalWords < 11 Then FontSize = 22 : FontSize2 = 14
     If TotalWords > 10 Then FontSize = 18 : FontSize2 = 12
     If TotalWords > 15 Then FontSize = 14 : FontSize2 = 10
-    TempFont = New Font(pFC.Families(1), FontSize, FontStyle.Regular)
+    TempFont = New Font(pFC.Families(1).Name, FontSize, FontStyle.Regular)
     TempFont2 = New Font(PreferredFont, FontSize2, FontStyle.Regular)
-    TempFont3 = New Font(pFC.Families(1), FontSize, FontStyle.Bold)
+    TempFont3 = New Font(pFC.Families(1).Name, FontSize, FontStyle.Bold)
     Array.Clear(WordUsed, 0, WordUsed.Length)
     LongWords = 1
     For X = 2 To TotalWords

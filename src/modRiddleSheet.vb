@@ -30,7 +30,7 @@ Module modRiddleSheet
                 ActivityFontSize = 14
                 AnswerFontSize = 10
         End Select
-        AnsFont = New Font(pFC.Families(1), ActivityFontSize, FontStyle.Regular)
+        AnsFont = New Font(pFC.Families(1).Name, ActivityFontSize, FontStyle.Regular)
         RegFont = New Font(PreferredFont, AnswerFontSize, FontStyle.Regular)
         Array.Clear(WordUsed, 0, WordUsed.Length)
         PreviousWord = 1

@@ -267,14 +267,14 @@ Module modSnakeSearch
         ' assignment, e.g. width 12 gives 17, 22 gives 14.5 and so 14, and 52 gives 7.
         ClipSize = 20 - PuzzleSizeX / 4
         ' pFC must already hold at least two families, since index 1 is used.
-        GridFont = New Font(pFC.Families(1), ClipSize, FontStyle.Regular)
+        GridFont = New Font(pFC.Families(1).Name, ClipSize, FontStyle.Regular)
         frmWorksheetForm.AnswerBox.SelectionFont = New Font("courier new", ClipSize, FontStyle.Regular)
 
         G = ""
         H = ""
 
         YSpcl = 1
-        ClipFont1 = New Font(pFC.Families(1), ClipSize, FontStyle.Regular)
+        ClipFont1 = New Font(pFC.Families(1).Name, ClipSize, FontStyle.Regular)
         frmWorksheetForm.ActivityBox.SelectionFont = ClipFont1
 
 

@@ -454,7 +454,7 @@ Calculate1:
         ' 3.5 = 16.5, which becomes 16.
         ltrSmall = CInt(20 - (PuzzleSizeX / 4))
 
-        Def = New Font(pFC.Families(1), ltrSmall)
+        Def = New Font(pFC.Families(1).Name, ltrSmall)
 
         ' The key uses Courier New, a fixed-width font, so its two-character cells line up in
         ' columns.
@@ -465,7 +465,7 @@ Calculate1:
         Dim GenRandom As Single = 1
         Dim BoxFont As Font
 
-        BoxFont = New Font(pFC.Families(1), ltrSmall)
+        BoxFont = New Font(pFC.Families(1).Name, ltrSmall)
 
         frmWorksheetForm.ActivityBox.SelectionFont = BoxFont
 

@@ -1,0 +1,3 @@
+Public Class frmAboutBox1
+
+End Class

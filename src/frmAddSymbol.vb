@@ -1,0 +1,3 @@
+Public Class frmAddSymbol
+
+End Class

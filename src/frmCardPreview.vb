@@ -1,0 +1,3 @@
+Public Class frmCardPreview
+
+End Class

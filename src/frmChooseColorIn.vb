@@ -1,0 +1,3 @@
+Public Class frmChooseColorIn
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmHWOptions
+
+End Class

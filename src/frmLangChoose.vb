@@ -1,0 +1,3 @@
+Public Class frmLangChoose
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmManageFolders
+
+End Class

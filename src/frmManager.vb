@@ -1,0 +1,3 @@
+Public Class frmManager
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmOptionsWordSearch1
+
+End Class

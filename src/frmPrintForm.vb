@@ -1,0 +1,3 @@
+Public Class frmPrintForm
+
+End Class

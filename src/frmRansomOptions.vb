@@ -1,0 +1,3 @@
+Public Class frmRansomOptions
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRegReminder
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmTipOfTheDay
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmWheelSearch
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmWordChainOptions
+
+End Class
