@@ -1,0 +1,175 @@
+''' <summary>
+''' Each activity from the title screen, unlicensed, on the evaluation lists, as a user runs it.
+''' </summary>
+Public Class ActivityTests
+
+    Private Shared Function Make(ByVal Activity As String, ByVal List As String) As frmWorksheetForm
+        StartFresh()
+        ClickActivity(Activity)
+        ChooseListAndWords(List)
+        Return MakeSheet()
+    End Function
+
+    <Fact>
+    Public Sub StudyGuideListsEveryChosenWordWithItsMeaning()
+        Ui.Run(Sub()
+                   Dim Sheet = Make("Study Guide", "Math Words")
+                   Assert.Contains("Study Guide", Sheet.ActivityBox.Text)
+                   Assert.Contains("finite:  having limits or an end; able to be counted", Sheet.ActivityBox.Text)
+                   Assert.Equal(25, Sheet.ActivityBox.Lines.Count(Function(L) L Like "#*)  *:  *"))
+                   Assert.False(Sheet.btnShowKey.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DefinitionFillInLeavesBlanksAndKeysTheMeanings()
+        Ui.Run(Sub()
+                   Dim Sheet = Make("Definition Fill-In", "Math Words")
+                   Assert.Contains("finite:___", Sheet.ActivityBox.Text)
+                   Assert.DoesNotContain("able to be counted", Sheet.ActivityBox.Text)
+                   Assert.Contains("finite:  having limits or an end; able to be counted", Sheet.AnswerBox.Text)
+                   Assert.True(Sheet.btnShowKey.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DictionaryHuntShowsOnlyTheChosenClueLetters()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Dictionary Hunt")
+                   ChooseListAndWords("Math Words")
+                   Assert.True(Forms.frmFormatHeadings.GroupBox2.Visible)
+                   Forms.frmFormatHeadings.RB4.Checked = True
+                   Dim Sheet = MakeSheet()
+                   Assert.Contains("f _  _  _  _  _ :  having limits or an end; able to be counted", Sheet.ActivityBox.Text)
+                   Assert.Contains("finite:  having limits", Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScrambleMixesTheLettersAndGivesTheMeaningAsHint()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Scramble")
+                   Answers.Enqueue(DialogResult.Yes)
+                   ChooseListAndWords("Math Words")
+                   Assert.Contains("would you like to give the word meaning as a hint?", String.Join("|", Messages))
+                   Dim Sheet = MakeSheet()
+                   Assert.Contains("Hint: having limits or an end; able to be counted", Sheet.ActivityBox.Text)
+                   Dim Line = Sheet.ActivityBox.Lines.Where(Function(L) L.StartsWith("____")).ToList()
+                   Assert.Equal(25, Line.Count)
+                   Assert.Contains(") finite", Sheet.AnswerBox.Text.Replace("  ", " "))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WriteSentencesGivesEachWordALine()
+        Ui.Run(Sub()
+                   Dim Sheet = Make("Write Sentences", "Math Words")
+                   Assert.Contains("finite", Sheet.ActivityBox.Text)
+                   Assert.False(Sheet.btnShowKey.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AlphabetizeKeysTheWordsInOrder()
+        Ui.Run(Sub()
+                   Dim Sheet = Make("Alphabetize", "Math Words")
+                   Dim Key = Sheet.AnswerBox.Text
+                   Assert.True(Key.IndexOf("angle") < Key.IndexOf("area") AndAlso Key.IndexOf("symmetry") < Key.IndexOf("volume"), Key)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Fill-In Quiz")>
+    <InlineData("Matching Quiz")>
+    <InlineData("True/False Quiz")>
+    <InlineData("Word Bank Quiz")>
+    <InlineData("Last Word Scramble")>
+    <InlineData("Spelling Quiz")>
+    <InlineData("Hangman Pages")>
+    Public Sub QuizMakesASheetAndItsKey(ByVal Activity As String)
+        Ui.Run(Sub()
+                   Dim Sheet = Make(Activity, "Vocabulary Set A")
+                   Assert.True(Sheet.btnShowKey.Visible)
+                   Assert.True(Sheet.ActivityBox.Text.Length > 200, Sheet.ActivityBox.Text)
+                   Assert.True(Sheet.AnswerBox.Text.Length > 100, Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+End Class
+
+Public Class RiddleAndOptionTests
+
+    <Fact>
+    Public Sub BlackoutAsksAboutDefinitionsAndHidesTheWords()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Blackout")
+                   Answers.Enqueue(DialogResult.Yes)
+                   ChooseListAndWords("Math Words")
+                   Assert.Equal("A", ActivityOptions)
+                   Dim Sheet = MakeSheet()
+                   Assert.True(Sheet.btnShowKey.Visible)
+                   Assert.Contains("(having limits or an end; able to be counted)", Sheet.ActivityBox.Text)
+                   ' The key keeps only each word's own letters, in the puzzle font's letter range.
+                   Dim Keyed = Sheet.AnswerBox.Lines.Where(Function(L) L Like "#*)   *").Select(Function(L) New String(L.Where(Function(C) AscW(C) >= 1057 And AscW(C) <= 1082).Select(Function(C) ChrW(AscW(C) - 1056 + 64)).ToArray())).ToList()
+                   Assert.Equal(25, Keyed.Count)
+                   Assert.Contains("FINITE", Keyed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClozeNeedsAStyleThenBlanksAllButTheFirstLetter()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("CLOZE Worksheet")
+                   ChooseListAndWords("Math Words")
+                   Forms.frmCLOZEOptions.Button1.PerformClick()
+                   Assert.Contains("You must make one choice before continuing...", Messages)
+                   Forms.frmCLOZEOptions.RB1.Checked = True
+                   Forms.frmCLOZEOptions.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Assert.Contains("f _ _ _ _ _", Sheet.ActivityBox.Text)
+                   Assert.Contains("finite", Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Riddle Worksheet")>
+    <InlineData("Scramble W/ Riddle")>
+    Public Sub RiddleSheetCarriesTheChosenRiddle(ByVal Activity As String)
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity(Activity)
+                   ChooseListAndWords("Math Words")
+                   Forms.frmChooseRiddle.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Assert.Contains("The Riddle: What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)
+                   Assert.Contains("A piano", Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Coded Riddle Worksheet")>
+    <InlineData("Crypto-Quip Worksheet")>
+    Public Sub CodedRiddlesUseTheRiddlesAdded(ByVal Activity As String)
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity(Activity)
+                   Forms.frmActivityInfo.Button1.PerformClick()
+                   With Forms.frmChooseRiddle
+                       Assert.False(.Button1.Enabled)
+                       .Button5.PerformClick()
+                       .Button5.PerformClick()
+                       .Button1.PerformClick()
+                   End With
+                   Assert.Equal(2, TotalWords)
+                   Dim Sheet = MakeSheet()
+                   Assert.True(Sheet.btnShowKey.Visible)
+                   Assert.Contains("1)   What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)
+                   Assert.Contains("2)   What gets wetter the more it dries?", Sheet.ActivityBox.Text)
+                   Assert.Contains("""A piano""", Sheet.AnswerBox.Text)
+                   Assert.DoesNotContain("A piano", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+End Class

@@ -1,0 +1,128 @@
+Imports System.Threading
+Imports System.Reflection
+
+''' <summary>
+''' Runs all form work on one thread, as the program does, pumps its events, and answers the
+''' message boxes and dialogs it opens (recording what they said).
+''' </summary>
+Friend Module Ui
+    Private Worker As Thread
+    Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private Closer As System.Windows.Forms.Timer
+    ''' <summary>Texts of the message boxes, and names of other dialogs, closed so far.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next message boxes; OK when empty.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>The file the next open or save dialog picks; Nothing cancels it.</summary>
+    Public FileAnswer As String
+
+    Public Function Forms() As AMSuite.My.MyProject.MyForms
+        Return AMSuite.My.MyProject.Forms
+    End Function
+
+    Public Function Dir() As String
+        Return AMSuite.My.MyProject.Application.Info.DirectoryPath
+    End Function
+
+    Public Sub Run(ByVal Body As Action)
+        SyncLock Work
+            If Worker Is Nothing Then
+                Worker = New Thread(AddressOf Serve)
+                Worker.SetApartmentState(ApartmentState.STA)
+                Worker.IsBackground = True
+                Worker.Start()
+            End If
+        End SyncLock
+        Dim Failure As Exception = Nothing
+        Dim Finished As New ManualResetEvent(False)
+        Work.Add(Sub()
+                     Try
+                         Body()
+                     Catch ex As Exception
+                         Failure = ex
+                     End Try
+                     Finished.Set()
+                 End Sub)
+        Finished.WaitOne()
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+    End Sub
+
+    Private Sub Serve()
+        Closer = New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Closer.Tick, AddressOf CloseDialogs
+        Closer.Start()
+        For Each Item In Work.GetConsumingEnumerable()
+            Item()
+        Next
+    End Sub
+
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not F.Modal Then Continue For
+            Dim Owner = F.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If Owner IsNot Nothing AndAlso TypeOf Owner.GetValue(F) Is FileDialog Then
+                Dim Dialog = Owner.GetValue(F)
+                Messages.Add(F.Text)
+                If FileAnswer Is Nothing Then
+                    F.DialogResult = DialogResult.Cancel
+                Else
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog), ComboBox).Text = FileAnswer
+                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog), Button).PerformClick()
+                    FileAnswer = Nothing
+                End If
+                Continue For
+            End If
+            Dim Field = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Messages.Add(If(Field Is Nothing, F.Name, CStr(Field.GetValue(F))))
+            F.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        Next
+    End Sub
+
+    ''' <summary>Pumps events until the condition holds; fails after the timeout.</summary>
+    Public Sub WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Integer = 20)
+        Dim Deadline = DateTime.Now.AddSeconds(Seconds)
+        Do Until Condition()
+            If DateTime.Now > Deadline Then Throw New TimeoutException("The program did not get there in time.")
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Closes every form and starts the program as on its first run.</summary>
+    Public Sub StartFresh()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            F.Dispose()
+        Next
+        For Each Name In {"ams.dat", "thelists.dat", "buttons.dbf"}
+            File.Delete(Path.Combine(Dir(), "data", Name))
+        Next
+        Messages.Clear()
+        Answers.Clear()
+        Forms.frmTitle.Show()
+        WaitFor(Function() Forms.frmTitle.Visible)
+    End Sub
+
+    Public Sub ClickActivity(ByVal Name As String)
+        Forms.frmTitle.Controls.OfType(Of Button).First(Function(B) B.Text = Name).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>From the activity screen on: picks the list and all its words.</summary>
+    Public Sub ChooseListAndWords(ByVal ListName As String)
+        Forms.frmActivityInfo.Button1.PerformClick()
+        With Forms.frmChooseList
+            .lstTheLists.SelectedIndex = .lstTheLists.FindString(ListName)
+            .Button1.PerformClick()
+        End With
+        Forms.frmChooseWords.Button3.PerformClick()
+        Forms.frmChooseWords.Button1.PerformClick()
+    End Sub
+
+    ''' <summary>Continues from the headings screen and waits for the finished worksheet.</summary>
+    Public Function MakeSheet(Optional ByVal Directions As String = "Do your best.") As frmWorksheetForm
+        Forms.frmFormatHeadings.txtDirections.Text = Directions
+        Forms.frmFormatHeadings.Button1.PerformClick()
+        WaitFor(Function() Application.OpenForms.OfType(Of frmPleaseWait).Count = 0 AndAlso Application.OpenForms.OfType(Of frmWorksheetForm).Any(Function(W) W.Visible))
+        Return Application.OpenForms.OfType(Of frmWorksheetForm).First()
+    End Function
+End Module
