@@ -642,6 +642,8 @@ Public Class frmPleaseWait
         WSFont = New Font(PreferredFont, 10, FontStyle.Bold)
         MakeWordBank()
         AddToEnd()
+        ' The bank used up every word, so WordUsed is cleared for the clues below.
+        Array.Clear(WordUsed, 0, WordUsed.Length)
         frmWorksheetForm.ActivityBox.SelectedText = vbLf
         For Y = 1 To TotalWords
             GetWordNumber()

@@ -1,0 +1,245 @@
+''' <summary>
+''' The activities that pass an options form, from the title screen on the evaluation lists.
+''' </summary>
+Public Class OptionTests
+
+    Private Shared Function Options(ByVal Activity As String, ByVal List As String) As frmOptionsWordSearch1
+        StartFresh()
+        ClickActivity(Activity)
+        ChooseListAndWords(List)
+        Return Forms.frmOptionsWordSearch1
+    End Function
+
+    Private Shared Function Continued(ByVal Form As frmOptionsWordSearch1) As frmWorksheetForm
+        Form.Button1.PerformClick()
+        Return MakeSheet()
+    End Function
+
+    <Fact>
+    Public Sub CrosswordGoesOnToItsColoursAndUsesTheDefinitionClues()
+        Ui.Run(Sub()
+                   Dim Form = Options("Crossword Puzzle", "Math Words")
+                   Form.rbBankB.Checked = True
+                   Form.Button1.PerformClick()
+                   Forms.frmCrosswordoptions1.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Assert.Equal("B", ActivityOptions)
+                   Assert.Contains("having limits or an end", Sheet.ActivityBox.Text)
+                   Assert.Contains("FINITE", Sheet.AnswerBox.Text.ToUpper())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MultipleChoiceQuizAsksTheDefinitionAndOffersWords()
+        Ui.Run(Sub()
+                   Dim Form = Options("Multiple Choice Quiz", "Math Words")
+                   Form.rbChoice3.Checked = True
+                   Dim Sheet = Continued(Form)
+                   Assert.Contains(") ""having limits or an end; able to be counted""", Sheet.ActivityBox.Text)
+                   Assert.Equal(25, Sheet.AnswerBox.Lines.Count(Function(L) L Like "#*)  [ABCD]"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SecretCodeEncodesTheWords()
+        Ui.Run(Sub()
+                   Dim Form = Options("Secret Code", "Math Words")
+                   Form.rbChoice2.Checked = True
+                   Dim Sheet = Continued(Form)
+                   Assert.Equal("B", ActivityOptions)
+                   Assert.Contains(")  finite", Sheet.AnswerBox.Text)
+                   Assert.DoesNotContain("FINITE", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OneAwayShiftsEveryLetterAndGivesHints()
+        Ui.Run(Sub()
+                   Dim Form = Options("One Away Worksheet", "Math Words")
+                   Dim Sheet = Continued(Form)
+                   Assert.True(GiveDef And MakeEasy)
+                   Assert.Contains("Definition:  having limits or an end", Sheet.ActivityBox.Text)
+                   Assert.Contains("Hint: ", Sheet.ActivityBox.Text)
+                   Assert.Contains(")   finite", Sheet.AnswerBox.Text)
+                   Assert.DoesNotContain("FINITE", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SnakeSearchHidesTheWordsAndPrintsScrambledClues()
+        Ui.Run(Sub()
+                   Dim Form = Options("Snake Search", "Math Words")
+                   Form.rbBankC.Checked = True
+                   Dim Sheet = Continued(Form)
+                   Assert.Equal("C", ActivityOptions)
+                   Assert.Contains("Word Bank:", Sheet.ActivityBox.Text)
+                   Assert.True(Sheet.AnswerBox.Text.Length > 200)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LicensePlatesAreMadeFromTheWords()
+        Ui.Run(Sub()
+                   Dim Form = Options("License Plates Worksheet", "Math Words")
+                   Form.rbChoice2.Checked = True
+                   Dim Sheet = Continued(Form)
+                   Assert.True(GiveWord And Not GiveDef)
+                   Assert.Contains(")  ____________  F1N1T" & vbLf, Sheet.ActivityBox.Text)
+                   Assert.Contains(")  finite  (having limits", Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+
+    ''' <summary>Finds a word in the key grid along one of the given steps.</summary>
+    Private Shared Function Found(ByVal Grid As List(Of String), ByVal Word As String, ByVal Steps As Integer(,)) As Boolean
+        For Y = 0 To Grid.Count - 1
+            For X = 0 To Grid(Y).Length - 1
+                For S = 0 To Steps.GetUpperBound(0)
+                    Dim K = 0
+                    Do While K < Word.Length
+                        Dim GX = X + K * Steps(S, 0), GY = Y + K * Steps(S, 1)
+                        If GY < 0 OrElse GY >= Grid.Count OrElse GX < 0 OrElse GX >= Grid(GY).Length OrElse Grid(GY)(GX) <> Word(K) Then Exit Do
+                        K += 1
+                    Loop
+                    If K = Word.Length Then Return True
+                Next
+            Next
+        Next
+        Return False
+    End Function
+
+    <Theory>
+    <InlineData("Square", True)>
+    <InlineData("Circle", False)>
+    Public Sub WordSearchHidesEveryWordInsideTheChosenShape(ByVal Shape As String, ByVal Easy As Boolean)
+        Ui.Run(Sub()
+                   Dim Form = Options("Word Search", "Earth Science")
+                   Form.nudSize.Value = 22
+                   Form.cmbShape.Text = Shape
+                   Form.chkEasy.Checked = Easy
+                   Dim Sheet = Continued(Form)
+                   Assert.Equal(Shape = "Square", JustASquare)
+                   Assert.Equal(Easy, MakeEasy)
+                   Assert.Contains("Word Bank:", Sheet.ActivityBox.Text)
+                   Assert.Contains("volcano", Sheet.ActivityBox.Text)
+                   ' The key shows each cell in two characters: blank outside the shape, a dot for a
+                   ' filler letter, the letter of a hidden word.
+                   Dim Size = PuzzleSizeX
+                   Dim Rows = Sheet.AnswerBox.Lines.Where(Function(L) L.Length = 2 * Size AndAlso L.Trim().Length > 0).ToList()
+                   Assert.Equal(Size, Rows.Count)
+                   Dim Grid = Rows.Select(Function(R) New String(Enumerable.Range(0, Size).Select(Function(I) R(2 * I + 1)).ToArray())).ToList()
+                   For Y = 1 To Size
+                       For X = 1 To Size
+                           Assert.Equal(WSShape(X, Y), Grid(Y - 1)(X - 1) <> " "c)
+                       Next
+                   Next
+                   If Shape = "Circle" Then Assert.False(WSShape(1, 1))
+                   Dim Straight = New Integer(,) {{1, 0}, {0, 1}, {-1, 0}, {0, -1}}
+                   Dim Any = New Integer(,) {{1, 0}, {0, 1}, {-1, 0}, {0, -1}, {1, 1}, {-1, -1}, {1, -1}, {-1, 1}}
+                   For W = 1 To TotalWords
+                       Assert.True(Found(Grid, UCase(Word(W)).Replace(" ", ""), If(Easy, Straight, Any)), Word(W))
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WordsOnlyListTurnsOffTheDefinitionChoices()
+        Ui.Run(Sub()
+                   Dim Form = Options("Crossword Puzzle", "Spelling List 1")
+                   Assert.False(Form.rbBankA.Enabled Or Form.rbBankB.Enabled)
+                   Assert.True(Form.rbBankC.Checked)
+                   Form = Options("Word Search", "Spelling List 1")
+                   Assert.True(Form.rbBankA.Enabled And Form.rbBankC.Enabled)
+                   Assert.False(Form.rbBankB.Enabled)
+                   Form = Options("Secret Code", "Spelling List 1")
+                   Assert.False(Form.rbChoice1.Enabled)
+                   Assert.True(Form.rbChoice2.Checked)
+                   Form = Options("One Away Worksheet", "Spelling List 1")
+                   Assert.False(Form.chkGiveDef.Enabled Or Form.chkGiveDef.Checked)
+                   Dim Sheet = Continued(Form)
+                   Assert.DoesNotContain("Definition:", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PicrossHidesThePictureInTheWordRows()
+        Ui.Run(Sub()
+                   Dim Form = Options("Vocabulary Picross", "Math Words")
+                   Assert.Contains("house", Form.lstPictures.Items.Cast(Of String))
+                   Dim Sheet = Continued(Form)
+                   Assert.EndsWith("house.pbm", PicrossFileName)
+                   ' Every cell of the picture file is read into PFilled(column, row).
+                   Dim Bits = String.Concat(File.ReadAllLines(PicrossFileName).Skip(3))
+                   For Y = 1 To 30
+                       For X = 1 To 50
+                           Assert.Equal(Bits((Y - 1) * 50 + X - 1) = "1"c, PFilled(X, Y))
+                       Next
+                   Next
+                   Dim Rows = Sheet.AnswerBox.Lines.Where(Function(L) L Like "##*").ToList()
+                   Assert.Equal(30, Rows.Count)
+                   ' Row 3 of the house holds the top of its roof.
+                   Assert.Equal(New String(ChrW(508), 23) & New String(ChrW(507), 4) & New String(ChrW(508), 23), Rows(2).Substring(2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RiddleBlackoutWithoutAWordBank()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Riddle Blackout")
+                   ChooseListAndWords("Math Words")
+                   Forms.frmChooseRiddle.Button1.PerformClick()
+                   Dim Form = Forms.frmOptionsWordSearch1
+                   Assert.Equal("No word bank", Form.rbBankC.Text)
+                   Form.rbBankC.Checked = True
+                   Dim Sheet = Continued(Form)
+                   Assert.Contains("The Riddle: What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)
+                   Assert.DoesNotContain("Word Bank:", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HandwritingPracticeWritesTheWordsAndDefinitions()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Handwriting Practice")
+                   ChooseListAndWords("Math Words")
+                   Forms.frmHWOptions.chkGiveDef.Checked = True
+                   Forms.frmHWOptions.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Assert.True(ShowTrace And GiveWord And GiveDef)
+                   Assert.Contains("finite          (having limits or an end; able to be counted)", Sheet.ActivityBox.Text)
+                   Assert.False(Sheet.btnShowKey.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RansomNotesAddTheCutOutPage()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Ransom Notes Worksheet")
+                   ChooseListAndWords("Math Words")
+                   Forms.frmRansomOptions.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Assert.Equal("A", ActivityOptions)
+                   ' Without letter pictures, each ransom letter is plain text and a space is three.
+                   Assert.Contains("having   limits   or   an   end;   able   to   be   counted", Sheet.ActivityBox.Text)
+                   Assert.Contains("Cut out the letters below", Sheet.ActivityBox.Text)
+                   Assert.Contains(")  finite", Sheet.AnswerBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColorInGivesEverySpaceAWordAndColour()
+        Ui.Run(Sub()
+                   StartFresh()
+                   ClickActivity("Vocabulary Color-In")
+                   ChooseListAndWords("Math Words")
+                   Assert.Equal("Garden", Forms.frmChooseColorIn.lstPictures.Text)
+                   Forms.frmChooseColorIn.Button1.PerformClick()
+                   Dim Sheet = MakeSheet()
+                   Dim Spaces = File.ReadAllLines(ColorInFile & ".cs").Count(Function(L) L.Trim() <> "")
+                   Assert.Equal(Spaces, Sheet.AnswerBox.Lines.Count(Function(L) L Like "Space [#]* -- (*)-*"))
+                   Assert.Contains("(Space # ", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+End Class
