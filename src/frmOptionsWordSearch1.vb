@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The options of the puzzles and quizzes, shown by ActivityNumber: size, shape and difficulty of
-''' a word search, the clue bank, the choices of the secret code, quiz and license plates, the One
-''' Away hints and the hidden picture of a picross.
+''' a word search, the clue bank, the choices of the secret code, quiz, wheel and license plates,
+''' the One Away hints and the hidden picture of a picross.
 ''' </summary>
 Public Class frmOptionsWordSearch1
 
@@ -28,7 +28,7 @@ Public Class frmOptionsWordSearch1
 
         grpSize.Visible = (ActivityNumber = 37)
         grpBank.Visible = (ActivityNumber = 1 Or ActivityNumber = 21 Or ActivityNumber = 29 Or ActivityNumber = 30 Or ActivityNumber = 37 Or ActivityNumber = 41)
-        grpChoices.Visible = (ActivityNumber = 3 Or ActivityNumber = 5 Or ActivityNumber = 36)
+        grpChoices.Visible = (ActivityNumber = 3 Or ActivityNumber = 5 Or ActivityNumber = 29 Or ActivityNumber = 36)
         grpOneAway.Visible = (ActivityNumber = 26)
         grpPicture.Visible = (ActivityNumber = 41)
 
@@ -44,6 +44,9 @@ Public Class frmOptionsWordSearch1
             Case 36
                 rbChoice1.Text = "Make each plate from the definition"
                 rbChoice2.Text = "Make each plate from the word"
+            Case 29
+                rbChoice1.Text = "Words read only clockwise, or outward along a spoke"
+                rbChoice2.Text = "Words read either way"
         End Select
         rbChoice3.Visible = (ActivityNumber = 3)
 
@@ -109,6 +112,8 @@ Public Class frmOptionsWordSearch1
             Case 36
                 GiveDef = rbChoice1.Checked
                 GiveWord = rbChoice2.Checked
+            Case 29
+                If rbChoice1.Checked Then SpinType = 1 Else SpinType = 2
             Case 26
                 GiveDef = chkGiveDef.Checked
                 MakeEasy = chkHints.Checked

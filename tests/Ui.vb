@@ -15,6 +15,8 @@ Friend Module Ui
     Public ReadOnly Answers As New Queue(Of DialogResult)
     ''' <summary>The file the next open or save dialog picks; Nothing cancels it.</summary>
     Public FileAnswer As String
+    ''' <summary>When set, handles the program's own dialogs instead of closing them.</summary>
+    Public DialogHandler As Action(Of Form)
 
     Public Function Forms() As AMSuite.My.MyProject.MyForms
         Return AMSuite.My.MyProject.Forms
@@ -73,6 +75,10 @@ Friend Module Ui
                 Continue For
             End If
             Dim Field = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If Field Is Nothing AndAlso DialogHandler IsNot Nothing Then
+                DialogHandler(F)
+                Continue For
+            End If
             Messages.Add(If(Field Is Nothing, F.Name, CStr(Field.GetValue(F))))
             F.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
         Next
@@ -98,6 +104,7 @@ Friend Module Ui
         Next
         Messages.Clear()
         Answers.Clear()
+        DialogHandler = Nothing
         Forms.frmTitle.Show()
         WaitFor(Function() Forms.frmTitle.Visible)
     End Sub
