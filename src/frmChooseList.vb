@@ -402,7 +402,7 @@ Public Class frmChooseList
                     "hint if you continue."
                 Case 28 'Scrabble
                 Case 10 'Beat Meaning >0 Mult Choice Words
-                Case 38 'CWC
+                Case 39 'CWC
                     G = "You have chosen a words-only list for your 'Class Word Chain' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
