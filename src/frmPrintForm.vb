@@ -181,7 +181,7 @@ Public Class frmPrintForm
     End Sub
 
     Private Sub DrawBingoCard(ByVal G As Graphics, ByVal Area As Rectangle, ByVal Grid As String(,), ByVal U As Single, ByVal Centre As StringFormat)
-        Dim Cell As Single = Math.Min(Area.Width, Area.Height - 80 * U) / 5
+        Dim Cell As Single = Math.Min(Area.Width - 1, Area.Height - 80 * U) / 5
         Dim Left As Single = Area.Left + (Area.Width - Cell * 5) / 2
         Using Head As New Font(PreferredFont, 40, FontStyle.Bold), Body As New Font(PreferredFont, 12, FontStyle.Bold)
             For Col As Integer = 0 To 4
