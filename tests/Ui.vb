@@ -17,6 +17,7 @@ Friend Module Ui
     Public FileAnswer As String
     ''' <summary>When set, handles the program's own dialogs instead of closing them.</summary>
     Public DialogHandler As Action(Of Form)
+    Private ReadOnly Handled As New HashSet(Of Form)
 
     Public Function Forms() As AMSuite.My.MyProject.MyForms
         Return AMSuite.My.MyProject.Forms
@@ -33,6 +34,8 @@ Friend Module Ui
                 Worker.SetApartmentState(ApartmentState.STA)
                 Worker.IsBackground = True
                 Worker.Start()
+                ' Forms left for the finalizer crash Mono's teardown, so they are disposed here.
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Run(AddressOf DisposeForms)
             End If
         End SyncLock
         Dim Failure As Exception = Nothing
@@ -60,7 +63,7 @@ Friend Module Ui
 
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not F.Modal Then Continue For
+            If Not F.Modal OrElse Handled.Contains(F) Then Continue For
             Dim Owner = F.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
             If Owner IsNot Nothing AndAlso TypeOf Owner.GetValue(F) Is FileDialog Then
                 Dim Dialog = Owner.GetValue(F)
@@ -76,7 +79,13 @@ Friend Module Ui
             End If
             Dim Field = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If Field Is Nothing AndAlso DialogHandler IsNot Nothing Then
-                DialogHandler(F)
+                ' Run outside this tick, so that message boxes the handler opens are answered too.
+                Handled.Add(F)
+                Dim Handler = DialogHandler
+                F.BeginInvoke(Sub()
+                                  Handler(F)
+                                  Handled.Remove(F)
+                              End Sub)
                 Continue For
             End If
             Messages.Add(If(Field Is Nothing, F.Name, CStr(Field.GetValue(F))))
@@ -94,11 +103,20 @@ Friend Module Ui
         Loop
     End Sub
 
-    ''' <summary>Closes every form and starts the program as on its first run.</summary>
-    Public Sub StartFresh()
+    ''' <summary>Disposes every form, open or hidden.</summary>
+    Private Sub DisposeForms()
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             F.Dispose()
         Next
+        For Each Field In GetType(AMSuite.My.MyProject.MyForms).GetFields().Where(Function(I) GetType(Form).IsAssignableFrom(I.FieldType))
+            Dim F = CType(Field.GetValue(Forms), Form)
+            If F IsNot Nothing Then F.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>Closes every form and starts the program as on its first run.</summary>
+    Public Sub StartFresh()
+        DisposeForms()
         For Each Name In {"ams.dat", "thelists.dat", "buttons.dbf"}
             File.Delete(Path.Combine(Dir(), "data", Name))
         Next
