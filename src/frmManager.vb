@@ -38,7 +38,7 @@ Public Class frmManager
     End Sub
 
     Private Sub btnNewList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewList.Click
-        frmCreateList1.ShowDialog()
+        frmCreateList1.Visible = True
     End Sub
 
     Private Sub btnEditList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditList.Click

@@ -17,17 +17,18 @@ Public Class ListTests
 
     ''' <summary>From the title screen: Vocabulary Lists and Options, then Create a New List.</summary>
     Private Shared Function NewList(ByVal Name As String, Optional ByVal Setup As Action(Of frmCreateList1) = Nothing) As frmCreateList2
-        Forms.frmTitle.VocabularyListsAndOptionsToolStripMenuItem.PerformClick()
-        DialogHandler = Sub(F)
-                            DialogHandler = Nothing
-                            Dim Create = CType(F, frmCreateList1)
-                            Create.TextBox1.Text = Name
-                            If Setup IsNot Nothing Then Setup(Create)
-                            Create.OK_Button.PerformClick()
-                            If Create.Visible Then Create.Cancel_Button.PerformClick()
-                        End Sub
+        If Application.OpenForms.OfType(Of frmManager).Count = 0 Then Forms.frmTitle.VocabularyListsAndOptionsToolStripMenuItem.PerformClick()
         Forms.frmManager.btnNewList.PerformClick()
-        Return If(Application.OpenForms.OfType(Of frmCreateList2).FirstOrDefault(), Nothing)
+        Dim Create = Forms.frmCreateList1
+        Create.TextBox1.Text = Name
+        If Setup IsNot Nothing Then Setup(Create)
+        Create.OK_Button.PerformClick()
+        If Create.Visible Then
+            Create.Cancel_Button.PerformClick()
+            Return Nothing
+        End If
+        Assert.Empty(Application.OpenForms.OfType(Of frmManager))
+        Return Forms.frmCreateList2
     End Function
 
     Private Shared Sub AddWord(ByVal Editor As frmCreateList2, ByVal W As String, Optional ByVal D As String = "")
