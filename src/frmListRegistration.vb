@@ -61,7 +61,7 @@ Public Class frmListRegistration
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
         G = "http://www.jalvotro.com"
-        Call Process.Start(G)
+        Call OpenDocument(G)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -501,12 +501,12 @@ Public Class frmTitle
 
     Private Sub CyvelorSoftwareHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CyvelorSoftwareHomePageToolStripMenuItem.Click
         G = "http://www.gepetosoftware.example"
-        System.Diagnostics.Process.Start(G)
+        OpenDocument(G)
     End Sub
 
     Private Sub CyvelorSoftwareSupportPageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CyvelorSoftwareSupportPageToolStripMenuItem.Click
         G = "http://www.gepetosoftware.example/supporthome.htm"
-        System.Diagnostics.Process.Start(G)
+        OpenDocument(G)
     End Sub
 
 
@@ -585,7 +585,7 @@ Public Class frmTitle
 
     Private Sub HelpAndUserGuideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpAndUserGuideToolStripMenuItem.Click
         G = My.Application.Info.DirectoryPath & "\ams-help\amsindex.htm"
-        System.Diagnostics.Process.Start(G)
+        OpenDocument(G)
 
     End Sub
 
@@ -613,7 +613,7 @@ Public Class frmTitle
 
     Private Sub HowToRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HowToRegisterToolStripMenuItem.Click
         G = "http://www.gepetosoftware.example/activitymakervs_purchase.htm"
-        System.Diagnostics.Process.Start(G)
+        OpenDocument(G)
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick

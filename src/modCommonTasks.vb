@@ -590,6 +590,19 @@ Start:
     End Sub
 
     ''' <summary>
+    ''' Opens a web address or a document with the desktop's program for it. Mono's shell execute
+    ''' does not reach xdg-open here ("Couldn't find executable"), so under Mono the request goes to
+    ''' xdg-open directly.
+    ''' </summary>
+    Public Sub OpenDocument(ByVal G As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            System.Diagnostics.Process.Start(G)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", """" & G.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Puts the control's drawing on the clipboard as a bitmap, for the Paste that follows.
     ''' </summary>
     Public Sub FormToClipBoard(ByVal C As System.Windows.Forms.Control)

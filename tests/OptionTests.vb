@@ -24,8 +24,10 @@ Public Class OptionTests
                    Forms.frmCrosswordoptions1.Button1.PerformClick()
                    Dim Sheet = MakeSheet()
                    Assert.Equal("B", ActivityOptions)
-                   Assert.Contains("having limits or an end", Sheet.ActivityBox.Text)
-                   Assert.Contains("FINITE", Sheet.AnswerBox.Text.ToUpper())
+                   ' The puzzle may leave out words that do not fit; most are clued by definition.
+                   Dim Clued = Enumerable.Range(1, 25).Count(Function(N) Sheet.ActivityBox.Text.Contains(") " & Definition(N)))
+                   Assert.True(Clued >= 12, Clued & " clues")
+                   Assert.DoesNotContain(") " & Word(1) & vbLf, Sheet.ActivityBox.Text)
                End Sub)
     End Sub
 

@@ -19,8 +19,8 @@ Public Class TitleTests
                    Assert.Equal(Names.OrderBy(Function(N) N), Shown.OrderBy(Function(N) N))
                    Assert.Equal(37, Forms.frmTitle.Controls.OfType(Of Label).Count(Function(L) L.Text = "*"))
                    Assert.Contains("Unregistered", Forms.frmTitle.Text)
-                   ' The tip shows on the first start of the day, and the next tip is stored.
-                   WaitFor(Function() Messages.Contains("frmTipOfTheDay"))
+                   ' The tip showed on the first start of the day, and the next tip is stored.
+                   Assert.Contains("frmTipOfTheDay", Messages)
                    Assert.Equal(Now.ToShortDateString, DatLines()(11))
                    Assert.Equal("2", DatLines()(7))
                    Assert.Equal("Font Run", DatLines()(10))

@@ -124,7 +124,8 @@ Friend Module Ui
         Answers.Clear()
         DialogHandler = Nothing
         Forms.frmTitle.Show()
-        WaitFor(Function() Forms.frmTitle.Visible)
+        ' A first start shows the tip of the day; it is closed before the test goes on.
+        WaitFor(Function() Messages.Contains("frmTipOfTheDay"))
     End Sub
 
     Public Sub ClickActivity(ByVal Name As String)
