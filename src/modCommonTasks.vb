@@ -407,7 +407,7 @@ Module modCommonTasks
     End Sub
 
     Public Sub MakeAMFont()
-        ' SizeFont and MakeCodeBank read pFC.Families(1).Name, so both files must load as separate
+        ' SizeFont and MakeCodeBank read pFC.Families(1), so both files must load as separate
         ' families before either is called.
         pFC.AddFontFile((My.Application.Info.DirectoryPath & "\data\hwfont.ttf").Replace("\", IO.Path.DirectorySeparatorChar))
         pFC.AddFontFile((My.Application.Info.DirectoryPath & "\data\fntam2.ttf").Replace("\", IO.Path.DirectorySeparatorChar))
