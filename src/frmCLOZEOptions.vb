@@ -11,8 +11,8 @@ Public Class frmCLOZEOptions
         Button1.Cursor = Cursors.Hand
         Button2.Cursor = Cursors.Hand
         If WordsOnly = True Then CheckBox1.Visible = False
-        ' Matches CheckBox1's initial checked state, and is still set True when the box is hidden.
-        GiveDef = True
+        ' Matches CheckBox1's initial checked state; a words-only list has no definitions to give.
+        GiveDef = Not WordsOnly
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -492,6 +492,7 @@ Public Class frmChooseList
             If Not GetG Then 'Don't clear definitions, this word list is not compatible with this activity
                 Exit Sub
             End If
+            GiveDef = False
         ElseIf ActivityNumber = 2 And WordsOnly = False Then 'Scramble with Definition Hints
             ' Only a Scramble with definitions asks; answering No sets GiveDef to False.
             If MsgBoxResult.No = MsgBox("For this Scramble workheet, would you like to give the word meaning as a hint?", vbYesNo) Then
@@ -499,8 +500,6 @@ Public Class frmChooseList
             Else
                 GiveDef = True
             End If
-        ElseIf WordsOnly = True Then
-            GiveDef = False
         End If
         frmChooseWords.Visible = True
         Me.Close()

@@ -135,7 +135,7 @@ Public Class frmChooseWords
             TempDef(X) = " "
         Next X
         For X = 0 To lstWords.CheckedItems.Count - 1
-            For Y = 1 To TotalWords
+            For Y = 1 To lstWords.Items.Count
                 ' lstWords is Sorted, so list positions do not match positions in Word(). Each
                 ' checked word is found again by its text. With duplicate words, the first match
                 ' supplies the definition.

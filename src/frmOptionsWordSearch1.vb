@@ -143,6 +143,8 @@ Public Class frmOptionsWordSearch1
         PuzzleSizeY = Size
         JustASquare = (Shape = "Square")
         Array.Clear(WSShape, 0, WSShape.Length)
+        ' A square grows by a row and a column while the words do not fit, so all of it is usable.
+        If JustASquare Then Size = WSShape.GetUpperBound(0)
         For X As Integer = 1 To Size
             For Y As Integer = 1 To Size
                 Select Case Shape

@@ -193,7 +193,7 @@ Public Class frmPleaseWait
         ' Option "C" leaves out the word bank.
         If ActivityOptions <> "C" Then MakeWordBank()
         frmWorksheetForm.AnswerBox.SelectedText = vbLf & vbLf
-        frmWorksheetForm.AnswerBox.SelectedText = "The Answer: " & vbLf
+        frmWorksheetForm.AnswerBox.SelectedText = "The Answer: " & TheAnswer & vbLf
         frmWorksheetForm.AnswerBox.SelectionFont = WSFont
     End Sub
     ''' <summary>
@@ -1122,9 +1122,10 @@ Public Class frmPleaseWait
                         T(Wordnumber) = True
                     Case Else
                         W = Int(Rnd() * TotalWords + 1)
-                        ' Distractor picks skip the correct word, which needs TotalWords of at
-                        ' least 2.
+                        ' Distractor picks skip the correct word and those already offered, which
+                        ' needs TotalWords of at least 4.
                         Do While T(W) = True Or W = Wordnumber : W = Int(Rnd() * TotalWords + 1) : Loop
+                        T(W) = True
                         If ActivityOptions = "B" Then BX(Y) = Word(W) Else BX(Y) = Definition(W)
                 End Select
                 Select Case Y
@@ -1164,7 +1165,7 @@ Public Class frmPleaseWait
     Private Sub MakeScramble()
         For X = 1 To TotalWords
             GetWordNumber()
-            ShuffleMe(Word(Wordnumber))
+            CurrentWord = Word(Wordnumber) : ShuffleMe(CurrentWord)
             frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Regular)
             frmWorksheetForm.ActivityBox.SelectedText = "____________________ " & Trim(Str(X)) & ") " & CurrentWord & vbLf
             If GiveDef = True Then
@@ -1233,7 +1234,8 @@ Public Class frmPleaseWait
             frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Bold Or FontStyle.Underline)
             frmWorksheetForm.ActivityBox.SelectedText = Word(X)
             frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
-            frmWorksheetForm.ActivityBox.SelectedText = ":  " & Definition(X) & vbLf & vbLf
+            If WordsOnly = False Then frmWorksheetForm.ActivityBox.SelectedText = ":  " & Definition(X)
+            frmWorksheetForm.ActivityBox.SelectedText = vbLf & vbLf
         Next X
     End Sub
     ''' <summary>

@@ -240,7 +240,7 @@ Module modCommonTasks
                     For X = 1 To TotalWords
                         GetWordNumber()
                         BankWord = Word(Wordnumber)
-                        If ActivityNumber = 41 Then BankWord = Format(X, "00") & ": " & BankWord
+                        If ActivityNumber = 41 Then BankWord = Format(Wordnumber, "00") & ": " & BankWord
                         ' After S2 words a line break ends the row and the counter restarts.
                         If Y = S2 Then
                             .ActivityBox.SelectedText = BankWord & vbLf
@@ -316,7 +316,7 @@ Module modCommonTasks
                             Y1 = 1
                         End If
                     Next X
-                    If L1 > L3 Then
+                    If L1 < L3 Then
                         L1 = L3
                     Else
                         L3 = L1

@@ -26,6 +26,7 @@ Module modSnakeSearch
         Dim GridFont As Font
         Dim IsSquare As Boolean
         Dim D As Integer
+        Dim KeyStart As Integer = frmWorksheetForm.AnswerBox.TextLength
 
         Dim ii As Integer
         Dim iii, RandomLetter As Integer
@@ -49,6 +50,9 @@ Module modSnakeSearch
         ' Tries starts at 1, so at most nine whole attempts run before giving up.
         Do While Tries <> 10
             Flipper = True
+            ' The key grids of a failed attempt are taken out again.
+            frmWorksheetForm.AnswerBox.Select(KeyStart, frmWorksheetForm.AnswerBox.TextLength - KeyStart)
+            frmWorksheetForm.AnswerBox.SelectedText = ""
             ' Blank cells hold a single space, and both placement and fill test for " ", not for
             ' an empty string.
             For ii = 1 To PuzzleSizeX

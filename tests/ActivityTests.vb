@@ -18,6 +18,10 @@ Public Class ActivityTests
                    Assert.Contains("finite:  having limits or an end; able to be counted", Sheet.ActivityBox.Text)
                    Assert.Equal(25, Sheet.ActivityBox.Lines.Count(Function(L) L Like "#*)  *:  *"))
                    Assert.False(Sheet.btnShowKey.Visible)
+                   ' A words-only list is printed without its "-----" meanings.
+                   Sheet = Make("Study Guide", "Spelling List 1")
+                   Assert.Contains("business", Sheet.ActivityBox.Text)
+                   Assert.DoesNotContain("-----", Sheet.ActivityBox.Text)
                End Sub)
     End Sub
 
@@ -59,6 +63,20 @@ Public Class ActivityTests
                    Dim Line = Sheet.ActivityBox.Lines.Where(Function(L) L.StartsWith("____")).ToList()
                    Assert.Equal(25, Line.Count)
                    Assert.Contains(") finite", Sheet.AnswerBox.Text.Replace("  ", " "))
+                   ' After that, a words-only list gets no hints.
+                   Sheet = Make("Scramble", "Spelling List 1")
+                   Assert.DoesNotContain("Hint:", Sheet.ActivityBox.Text)
+                   ' The key keeps the spaces of a term of several words.
+                   StartFresh()
+                   ClickActivity("Scramble")
+                   DialogHandler = Sub(F)
+                                       DialogHandler = Nothing
+                                       CType(F, frmLangChoose).rbFirst.Checked = True
+                                       CType(F, frmLangChoose).OK_Button.PerformClick()
+                                   End Sub
+                   ChooseListAndWords("Spanish")
+                   Sheet = MakeSheet()
+                   Assert.Contains(")  el pollo" & vbLf, Sheet.AnswerBox.Text)
                End Sub)
     End Sub
 
@@ -131,6 +149,15 @@ Public Class RiddleAndOptionTests
                    Dim Sheet = MakeSheet()
                    Assert.Contains("f _ _ _ _ _", Sheet.ActivityBox.Text)
                    Assert.Contains("finite", Sheet.AnswerBox.Text)
+                   ' A words-only list has no meanings to give as clues.
+                   StartFresh()
+                   ClickActivity("CLOZE Worksheet")
+                   ChooseListAndWords("Spelling List 1")
+                   Forms.frmCLOZEOptions.RB1.Checked = True
+                   Forms.frmCLOZEOptions.Button1.PerformClick()
+                   Sheet = MakeSheet()
+                   Assert.Contains("b _ _ _ _ _ _ _", Sheet.ActivityBox.Text)
+                   Assert.DoesNotContain("-----", Sheet.ActivityBox.Text)
                End Sub)
     End Sub
 

@@ -3,10 +3,10 @@
 ''' </summary>
 Public Class OptionTests
 
-    Private Shared Function Options(ByVal Activity As String, ByVal List As String) As frmOptionsWordSearch1
+    Private Shared Function Options(ByVal Activity As String, ByVal List As String, Optional ByVal Count As Integer = 0) As frmOptionsWordSearch1
         StartFresh()
         ClickActivity(Activity)
-        ChooseListAndWords(List)
+        ChooseListAndWords(List, Count)
         Return Forms.frmOptionsWordSearch1
     End Function
 
@@ -39,6 +39,12 @@ Public Class OptionTests
                    Dim Sheet = Continued(Form)
                    Assert.Contains(") ""having limits or an end; able to be counted""", Sheet.ActivityBox.Text)
                    Assert.Equal(25, Sheet.AnswerBox.Lines.Count(Function(L) L Like "#*)  [ABCD]"))
+                   ' Four different choices per question.
+                   Dim Choices = Text.RegularExpressions.Regex.Matches(Sheet.ActivityBox.Text, "\t[ABCD]\. ([^\t\n]*)").Cast(Of Text.RegularExpressions.Match).Select(Function(M) M.Groups(1).Value).ToList()
+                   Assert.Equal(100, Choices.Count)
+                   For Q = 0 To 24
+                       Assert.Equal(4, Choices.Skip(Q * 4).Take(4).Distinct().Count())
+                   Next
                End Sub)
     End Sub
 
@@ -70,12 +76,18 @@ Public Class OptionTests
     <Fact>
     Public Sub SnakeSearchHidesTheWordsAndPrintsScrambledClues()
         Ui.Run(Sub()
-                   Dim Form = Options("Snake Search", "Math Words")
+                   ' A grid as wide as "circumference" cannot hold it, so the first attempt fails.
+                   Dim Form = Options("Snake Search", "Math Words", 6)
                    Form.rbBankC.Checked = True
                    Dim Sheet = Continued(Form)
                    Assert.Equal("C", ActivityOptions)
                    Assert.Contains("Word Bank:", Sheet.ActivityBox.Text)
-                   Assert.True(Sheet.AnswerBox.Text.Length > 200)
+                   ' The key holds one grid a word, each as wide as the puzzle on the sheet.
+                   Dim Key = Sheet.AnswerBox.Lines.SkipWhile(Function(L) Not L.EndsWith(":")).ToList()
+                   Dim Grid = Key.Where(Function(L) L.Length > 0 AndAlso Not L.EndsWith(":")).ToList()
+                   Assert.Equal(6, Key.Where(Function(L) L.EndsWith(":")).Count())
+                   Assert.Equal(6 * PuzzleSizeY, Grid.Count)
+                   Assert.All(Grid, Sub(L) Assert.Equal(2 * PuzzleSizeX, L.Length))
                End Sub)
     End Sub
 
@@ -89,6 +101,19 @@ Public Class OptionTests
                    Assert.Contains(")  ____________  F1N1T" & vbLf, Sheet.ActivityBox.Text)
                    Assert.Contains(")  finite  (having limits", Sheet.AnswerBox.Text)
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The definitions bank has two columns split by a tab, each definition wrapped over lines of
+    ''' its column: every definition is there in full.
+    ''' </summary>
+    Private Shared Sub BankHoldsEveryDefinition(ByVal Sheet As frmWorksheetForm)
+        Dim Rows = Sheet.ActivityBox.Lines.SkipWhile(Function(L) Not L.StartsWith("Word Bank:")).Skip(1).Select(Function(L) L.Split(vbTab(0))).ToList()
+        Dim Columns = String.Join(" ", Rows.Select(Function(R) R(0))) & " " & String.Join(" ", Rows.Where(Function(R) R.Length > 1).Select(Function(R) R(1)))
+        Dim Spaces As New Text.RegularExpressions.Regex("\s+")
+        For N = 1 To TotalWords
+            Assert.Contains(Spaces.Replace(N & ") " & Definition(N), " "), Spaces.Replace(Columns, " "))
+        Next
     End Sub
 
     ''' <summary>Finds a word in the key grid along one of the given steps.</summary>
@@ -110,19 +135,27 @@ Public Class OptionTests
     End Function
 
     <Theory>
-    <InlineData("Square", True)>
-    <InlineData("Circle", False)>
-    Public Sub WordSearchHidesEveryWordInsideTheChosenShape(ByVal Shape As String, ByVal Easy As Boolean)
+    <InlineData("Square", True, 10, "Earth Science")>
+    <InlineData("Circle", False, 22, "Math Words")>
+    Public Sub WordSearchHidesEveryWordInsideTheChosenShape(ByVal Shape As String, ByVal Easy As Boolean, ByVal StartSize As Integer, ByVal List As String)
         Ui.Run(Sub()
-                   Dim Form = Options("Word Search", "Earth Science")
-                   Form.nudSize.Value = 22
+                   Dim Form = Options("Word Search", List)
+                   Form.nudSize.Value = StartSize
                    Form.cmbShape.Text = Shape
                    Form.chkEasy.Checked = Easy
+                   ' The circle's bank gives the definitions, the left column of Math Words four lines longer.
+                   Form.rbBankB.Checked = Not Easy
                    Dim Sheet = Continued(Form)
                    Assert.Equal(Shape = "Square", JustASquare)
                    Assert.Equal(Easy, MakeEasy)
                    Assert.Contains("Word Bank:", Sheet.ActivityBox.Text)
-                   Assert.Contains("volcano", Sheet.ActivityBox.Text)
+                   If Easy Then
+                       Assert.Contains("volcano", Sheet.ActivityBox.Text)
+                   Else
+                       BankHoldsEveryDefinition(Sheet)
+                   End If
+                   ' A square too small for "precipitation" grows until the words fit.
+                   If Shape = "Square" Then Assert.True(PuzzleSizeX >= 13, PuzzleSizeX.ToString())
                    ' The key shows each cell in two characters: blank outside the shape, a dot for a
                    ' filler letter, the letter of a hidden word.
                    Dim Size = PuzzleSizeX
@@ -178,6 +211,9 @@ Public Class OptionTests
                    Next
                    Dim Rows = Sheet.AnswerBox.Lines.Where(Function(L) L Like "##*").ToList()
                    Assert.Equal(30, Rows.Count)
+                   ' Each word of the bank carries the number of its row.
+                   Dim Bank = Sheet.ActivityBox.Text.Split(vbTab(0), vbLf(0)).Where(Function(B) B Like "##: *")
+                   Assert.Equal(Enumerable.Range(1, TotalWords).Select(Function(N) Format(N, "00") & ": " & Word(N)).OrderBy(Function(B) B), Bank.OrderBy(Function(B) B))
                    ' Row 3 of the house holds the top of its roof.
                    Assert.Equal(New String(ChrW(508), 23) & New String(ChrW(507), 4) & New String(ChrW(508), 23), Rows(2).Substring(2))
                End Sub)
@@ -196,6 +232,7 @@ Public Class OptionTests
                    Dim Sheet = Continued(Form)
                    Assert.Contains("The Riddle: What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)
                    Assert.DoesNotContain("Word Bank:", Sheet.ActivityBox.Text)
+                   Assert.Contains("The Answer: A piano", Sheet.AnswerBox.Text)
                End Sub)
     End Sub
 

@@ -24,9 +24,15 @@ Public Class RefusalTests
                    Assert.Contains("ActivityMaker needs at least 2 words selected to make a Matching Quiz", Messages)
                    Assert.True(Forms.frmChooseWords.Visible)
                    Assert.Empty(Application.OpenForms.OfType(Of frmFormatHeadings))
-                   Mark(2)
+                   ' Every word marked when Next succeeds is on the sheet.
+                   Dim Marked = Forms.frmChooseWords.lstWords.Items.Cast(Of String).Take(8).ToList()
+                   Mark(8)
                    Assert.True(Forms.frmFormatHeadings.Visible)
-                   Assert.Equal(2, TotalWords)
+                   Assert.Equal(8, TotalWords)
+                   Dim Sheet = MakeSheet()
+                   For Each W In Marked
+                       Assert.Contains(W, Sheet.ActivityBox.Text)
+                   Next
                End Sub)
     End Sub
 

@@ -133,14 +133,17 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
-    ''' <summary>From the activity screen on: picks the list and all its words.</summary>
-    Public Sub ChooseListAndWords(ByVal ListName As String)
+    ''' <summary>From the activity screen on: picks the list and all its words, or its first Count.</summary>
+    Public Sub ChooseListAndWords(ByVal ListName As String, Optional ByVal Count As Integer = 0)
         Forms.frmActivityInfo.Button1.PerformClick()
         With Forms.frmChooseList
             .lstTheLists.SelectedIndex = .lstTheLists.FindString(ListName)
             .Button1.PerformClick()
         End With
-        Forms.frmChooseWords.Button3.PerformClick()
+        If Count = 0 Then Forms.frmChooseWords.Button3.PerformClick()
+        For I = 0 To Count - 1
+            Forms.frmChooseWords.lstWords.SetItemChecked(I, True)
+        Next
         Forms.frmChooseWords.Button1.PerformClick()
     End Sub
 
