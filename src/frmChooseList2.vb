@@ -238,7 +238,7 @@ Public Class frmChooseList2
         Array.Clear(Word, 0, Word.Length)
         Array.Clear(Definition, 0, Definition.Length)
 
-        For X = 1 To LL
+        For X = 0 To LL - 1
             If ListLang(X, 2) = ListName Then
                 LangHold = ListLang(X, 1)
                 ' A language code of "E" is stored as an empty LangHold.
@@ -361,7 +361,7 @@ Public Class frmChooseList2
                 End If
 
                 X = 0
-                Do While X < lstTempFolderList.Items.Count - 1
+                Do While X < lstTempFolderList.Items.Count
                     If lstTempFolderList.Items.Item(X) = ListName Then
                         lstTempFolderList.Items.RemoveAt(X)
                     End If

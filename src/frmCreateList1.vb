@@ -19,10 +19,10 @@ Public Class frmCreateList1
 
         Do While TestIt1.Peek <> -1
             H = TestIt1.ReadLine
-            ' A name may carry a tag like "[W] Animals"; Substring(4) drops "[W]" and the
-            ' following space, leaving "Animals".
+            ' A name may carry a tag like "[W]Animals"; Substring(3) drops "[W]", leaving
+            ' "Animals".
             If H.Substring(0, 1) = "[" And Mid(H, 3, 1) = "]" Then
-                H = H.Substring(4)
+                H = H.Substring(3)
             End If
             ' Names match ignoring case and surrounding spaces on both sides.
             If LCase(G) = Trim(LCase(H)) Then
@@ -113,6 +113,7 @@ Public Class frmCreateList1
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked Then
             If MsgBoxResult.No = MsgBox("Warning: If you create a words-only list with no definitions, this will greatly limit gameplay choices. While some games will still be playable, games which require a definition will not be. Are you sure you want to do this?", MsgBoxStyle.YesNo) Then
+                CheckBox1.Checked = False
                 Exit Sub
             Else
                 CheckBox2.Checked = False

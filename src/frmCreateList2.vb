@@ -7,6 +7,7 @@ Public Class frmCreateList2
     Dim X As Integer
     Dim Y As Integer
     Dim CancelEdit As Boolean
+    Dim NameHold As String
 
     Private Sub frmCreateList2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ScreenSize(Me)
@@ -14,6 +15,7 @@ Public Class frmCreateList2
         Me.BackgroundImageLayout = ImageLayout.Tile
         Me.BackgroundImage = My.Resources.AMS_Back1
         Me.Text = ListName
+        NameHold = ListName
         GroupBox1.Text = "Total words in this list: " & Trim(Str(TotalWords))
         Label1.Text = "Word Number: " & Trim(Str(TotalWords + 1))
         Label1.BackColor = Color.Transparent
@@ -321,6 +323,7 @@ ValidateList:
             Next
 
             TotalWords = TotalWordsHold
+            ListName = NameHold
             ' This stops the "saved" message from appearing when the user chose to discard
             ' changes.
             CancelEdit = True

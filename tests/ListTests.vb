@@ -57,8 +57,13 @@ Public Class ListTests
     Public Sub WordsOnlyAndForeignListsAreStoredWithTheirMarks()
         Ui.Run(Sub()
                    StartFresh()
-                   Answers.Enqueue(DialogResult.Yes)
+                   ' No to the words-only warning leaves a list with meanings.
+                   Answers.Enqueue(DialogResult.No)
                    Dim Editor = NewList("Sight Words", Sub(C) C.CheckBox1.Checked = True)
+                   Assert.True(Editor.DefBox.Visible)
+                   Editor.QuitToolStripMenuItem.PerformClick()
+                   Answers.Enqueue(DialogResult.Yes)
+                   Editor = NewList("Sight Words", Sub(C) C.CheckBox1.Checked = True)
                    Assert.False(Editor.DefBox.Visible)
                    AddWord(Editor, "where")
                    AddWord(Editor, "there")
@@ -96,6 +101,9 @@ Public Class ListTests
                    Assert.Contains("Type a name for your list before you continue...", Messages)
                    Assert.Null(NewList("my first list"))
                    Assert.Contains("The list name you typed already exists. Please choose another name for your new list.", Messages)
+                   ' A name taken by a tagged list is taken too.
+                   File.WriteAllLines(Path.Combine(Dir(), "data", "thelists.dat"), ListFile().Concat({"<New List>", "[S]Colores", "rojo", "red"}))
+                   Assert.Null(NewList("colores"))
                    Dim Editor = NewList("Pond Life")
                    AddWord(Editor, "frog", "an animal that hops")
                    AddWord(Editor, "Frog", "a green jumper")
@@ -116,7 +124,10 @@ Public Class ListTests
                    End With
                    Dim Editor = Forms.frmCreateList2
                    Assert.Equal(5, Editor.TheList.Items.Count)
-                   ' Quit without saving puts the list back as it was.
+                   ' Quit without saving puts the list back as it was, its name included.
+                   DialogHandler = Sub(F) TypeAndOk(F, "Fish Friends")
+                   Editor.RenameListToolStripMenuItem.PerformClick()
+                   DialogHandler = Nothing
                    Editor.TheList.SelectedIndex = 0
                    Editor.DeleteWordToolStripMenuItem.PerformClick()
                    Answers.Enqueue(DialogResult.Yes)
@@ -153,6 +164,8 @@ Public Class ListTests
         Ui.Run(Sub()
                    StartFresh()
                    File.WriteAllLines(Path.Combine(Dir(), "data", "thelists.dat"), {"One", "a", "b", "<New List>", "[S]Two", "c", "d", "<New List>", "Three", "e", "f"})
+                   Dim Folders = Path.Combine(Dir(), "data", "folders.dat")
+                   File.WriteAllLines(Folders, {"^Mine", "One", "Three"})
                    Forms.frmTitle.VocabularyListsAndOptionsToolStripMenuItem.PerformClick()
                    Forms.frmManager.btnDeleteList.PerformClick()
                    With Forms.frmChooseList2
@@ -165,11 +178,19 @@ Public Class ListTests
                        Answers.Enqueue(DialogResult.Yes)
                        .Button1.PerformClick()
                        Assert.Equal(New String() {"[S]Two", "c", "d"}, ListFile())
+                       Assert.Equal({"^Mine"}, File.ReadAllLines(Folders))
                        Answers.Enqueue(DialogResult.No)
                        .lstTheLists.SelectedIndex = 0
                        .Button1.PerformClick()
                        Assert.Equal(3, ListFile().Length)
+                       .Button2.PerformClick()
                    End With
+                   ' Editing the first tagged list keeps its tag.
+                   Forms.frmManager.btnEditList.PerformClick()
+                   Forms.frmChooseList2.lstTheLists.SelectedIndex = 0
+                   Forms.frmChooseList2.Button1.PerformClick()
+                   Forms.frmCreateList2.SaveAndQuitToolStripMenuItem.PerformClick()
+                   Assert.Equal(New String() {"[S]Two", "c", "d"}, ListFile())
                End Sub)
     End Sub
 
