@@ -8,13 +8,7 @@ Public Class WheelTests
         Dim Shown As frmWheelSearch = Nothing
         StartFresh()
         ClickActivity("Wheel Search")
-        Forms.frmActivityInfo.Button1.PerformClick()
-        Forms.frmChooseList.lstTheLists.SelectedIndex = Forms.frmChooseList.lstTheLists.FindString("Reading Words")
-        Forms.frmChooseList.Button1.PerformClick()
-        For I = 0 To Count - 1
-            Forms.frmChooseWords.lstWords.SetItemChecked(I, True)
-        Next
-        Forms.frmChooseWords.Button1.PerformClick()
+        ChooseListAndWords("Reading Words", Count)
         Forms.frmOptionsWordSearch1.rbBankC.Checked = True
         Forms.frmOptionsWordSearch1.rbChoice2.Checked = Either
         Forms.frmOptionsWordSearch1.Button1.PerformClick()
