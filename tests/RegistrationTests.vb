@@ -131,12 +131,13 @@ Public Class RegistrationTests
                    Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Log)
                    Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(Dir(), "..", "..", "..", "..", "stubs")) & ":" & Environment.GetEnvironmentVariable("PATH"))
                    With Forms.frmTitle
-                       .HelpAndUserGuideToolStripMenuItem.PerformClick()
-                       .HowToRegisterToolStripMenuItem.PerformClick()
-                       .CyvelorSoftwareHomePageToolStripMenuItem.PerformClick()
-                       .CyvelorSoftwareSupportPageToolStripMenuItem.PerformClick()
+                       Dim Items = {.HelpAndUserGuideToolStripMenuItem, .HowToRegisterToolStripMenuItem, .CyvelorSoftwareHomePageToolStripMenuItem, .CyvelorSoftwareSupportPageToolStripMenuItem}
+                       For Each Item In Items
+                           Dim Lines = Array.IndexOf(Items, Item) + 1
+                           Item.PerformClick()
+                           WaitFor(Function() File.Exists(Log) AndAlso File.ReadAllLines(Log).Length = Lines)
+                       Next
                    End With
-                   WaitFor(Function() File.Exists(Log) AndAlso File.ReadAllLines(Log).Length = 4)
                    Dim Opened = File.ReadAllLines(Log)
                    Assert.Equal(Path.Combine(Dir(), "ams-help", "amsindex.htm"), Opened(0))
                    Assert.True(File.Exists(Opened(0)))
