@@ -16,10 +16,17 @@ Public Class CardTests
         Dim Before = If(Directory.Exists(Folder), Directory.GetFiles(Folder).Length, 0)
         Form.btnPrint.PerformClick()
         WaitFor(Function() Directory.Exists(Folder) AndAlso Directory.GetFiles(Folder).Length > Before, 60)
-        Threading.Thread.Sleep(1000)
+        ' The PDF printer writes the file while the job runs: wait until CUPS has no job left.
+        WaitFor(Function() ProgramOutput("lpstat", "-o") = "", 60)
         Dim Pdf = Directory.GetFiles(Folder).OrderBy(Function(F) File.GetLastWriteTime(F)).Last()
-        Dim Info = Process.Start(New ProcessStartInfo("pdfinfo", """" & Pdf & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Return CInt(Info.StandardOutput.ReadToEnd().Split(CChar(vbLf)).First(Function(L) L.StartsWith("Pages:")).Substring(6).Trim())
+        Return CInt(ProgramOutput("pdfinfo", """" & Pdf & """").Split(CChar(vbLf)).First(Function(L) L.StartsWith("Pages:")).Substring(6).Trim())
+    End Function
+
+    Private Shared Function ProgramOutput(ByVal Program As String, ByVal Arguments As String) As String
+        Dim Info = Process.Start(New ProcessStartInfo(Program, Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Output = Info.StandardOutput.ReadToEnd()
+        Info.WaitForExit()
+        Return Output.Trim()
     End Function
 
     <Fact>
