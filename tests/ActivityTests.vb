@@ -4,9 +4,7 @@
 Public Class ActivityTests
 
     Private Shared Function Make(ByVal Activity As String, ByVal List As String) As frmWorksheetForm
-        StartFresh()
-        ClickActivity(Activity)
-        ChooseListAndWords(List)
+        StartActivity(Activity, List)
         Return MakeSheet()
     End Function
 
@@ -39,9 +37,7 @@ Public Class ActivityTests
     <Fact>
     Public Sub DictionaryHuntShowsOnlyTheChosenClueLetters()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Dictionary Hunt")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Dictionary Hunt", "Math Words")
                    Assert.True(Forms.frmFormatHeadings.GroupBox2.Visible)
                    Forms.frmFormatHeadings.RB4.Checked = True
                    Dim Sheet = MakeSheet()
@@ -139,9 +135,7 @@ Public Class RiddleAndOptionTests
     <Fact>
     Public Sub ClozeNeedsAStyleThenBlanksAllButTheFirstLetter()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("CLOZE Worksheet")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("CLOZE Worksheet", "Math Words")
                    Forms.frmCLOZEOptions.Button1.PerformClick()
                    Assert.Contains("You must make one choice before continuing...", Messages)
                    Forms.frmCLOZEOptions.RB1.Checked = True
@@ -150,9 +144,7 @@ Public Class RiddleAndOptionTests
                    Assert.Contains("f _ _ _ _ _", Sheet.ActivityBox.Text)
                    Assert.Contains("finite", Sheet.AnswerBox.Text)
                    ' A words-only list has no meanings to give as clues.
-                   StartFresh()
-                   ClickActivity("CLOZE Worksheet")
-                   ChooseListAndWords("Spelling List 1")
+                   StartActivity("CLOZE Worksheet", "Spelling List 1")
                    Forms.frmCLOZEOptions.RB1.Checked = True
                    Forms.frmCLOZEOptions.Button1.PerformClick()
                    Sheet = MakeSheet()
@@ -166,9 +158,7 @@ Public Class RiddleAndOptionTests
     <InlineData("Scramble W/ Riddle")>
     Public Sub RiddleSheetCarriesTheChosenRiddle(ByVal Activity As String)
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity(Activity)
-                   ChooseListAndWords("Math Words")
+                   StartActivity(Activity, "Math Words")
                    Forms.frmChooseRiddle.Button1.PerformClick()
                    Dim Sheet = MakeSheet()
                    Assert.Contains("The Riddle: What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)

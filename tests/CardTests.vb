@@ -4,9 +4,7 @@
 Public Class CardTests
 
     Private Shared Function PrintForm(ByVal Activity As String, ByVal List As String) As frmPrintForm
-        StartFresh()
-        ClickActivity(Activity)
-        ChooseListAndWords(List)
+        StartActivity(Activity, List)
         Return Forms.frmPrintForm
     End Function
 
@@ -90,9 +88,7 @@ Public Class CardTests
     <Fact>
     Public Sub BulletinBoardSignsShowEachWordLargeAndPrintOneAPage()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Bulletin Board Signs")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Bulletin Board Signs", "Math Words")
                    With Forms.frmCardPreview
                        Assert.Equal("angle", .lblSign.Text)
                        Assert.Equal("the space between two lines that meet at a point", .lblDef.Text)
@@ -113,9 +109,7 @@ Public Class CardTests
     <Fact>
     Public Sub ClassWordChainClosesIntoOneLoop()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Class Word Chain")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Class Word Chain", "Math Words")
                    Forms.frmWordChainOptions.chkShuffle.Checked = True
                    Assert.Equal(25, Forms.frmWordChainOptions.lstChain.Items.Count)
                    Forms.frmWordChainOptions.Button1.PerformClick()
@@ -137,17 +131,13 @@ Public Class CardTests
         Ui.Run(Sub()
                    StartFresh()
                    ClickActivity("Class Word Chain")
-                   Forms.frmActivityInfo.Button1.PerformClick()
+                   ChooseList("Spelling List 1")
                    With Forms.frmChooseList
-                       .lstTheLists.SelectedIndex = .lstTheLists.FindString("Spelling List 1")
-                       .Button1.PerformClick()
                        Assert.Contains("'Class Word Chain' Activity. This activity requires definitions", Messages.Last())
                        .lstTheLists.SelectedIndex = .lstTheLists.FindString("Math Words")
                        .Button1.PerformClick()
                    End With
-                   Forms.frmChooseWords.lstWords.SetItemChecked(0, True)
-                   Forms.frmChooseWords.lstWords.SetItemChecked(1, True)
-                   Forms.frmChooseWords.Button1.PerformClick()
+                   MarkWords(2)
                    Assert.Contains("You must choose at least 3 words to make a playable Class Word Chain.", Messages)
                    Assert.True(Forms.frmChooseWords.Visible)
                End Sub)

@@ -5,7 +5,7 @@
 Public Class ListTests
 
     Private Shared Function ListFile() As String()
-        Return File.ReadAllLines(Path.Combine(Dir(), "data", "thelists.dat"))
+        Return File.ReadAllLines(DataPath("thelists.dat"))
     End Function
 
     ''' <summary>Answers the program's own dialog: types into its first text box and clicks OK.</summary>
@@ -102,7 +102,7 @@ Public Class ListTests
                    Assert.Null(NewList("my first list"))
                    Assert.Contains("The list name you typed already exists. Please choose another name for your new list.", Messages)
                    ' A name taken by a tagged list is taken too.
-                   File.WriteAllLines(Path.Combine(Dir(), "data", "thelists.dat"), ListFile().Concat({"<New List>", "[S]Colores", "rojo", "red"}))
+                   File.WriteAllLines(DataPath("thelists.dat"), ListFile().Concat({"<New List>", "[S]Colores", "rojo", "red"}))
                    Assert.Null(NewList("colores"))
                    Dim Editor = NewList("Pond Life")
                    AddWord(Editor, "frog", "an animal that hops")
@@ -132,7 +132,7 @@ Public Class ListTests
                    Editor.DeleteWordToolStripMenuItem.PerformClick()
                    Answers.Enqueue(DialogResult.Yes)
                    Editor.QuitToolStripMenuItem.PerformClick()
-                   Assert.Equal(File.ReadAllLines(Path.Combine(Dir(), "data", "thelists.new")), ListFile())
+                   Assert.Equal(File.ReadAllLines(DataPath("thelists.new")), ListFile())
                    ' Rename, add, change and delete, then save.
                    Forms.frmManager.btnEditList.PerformClick()
                    Forms.frmChooseList2.lstTheLists.SelectedIndex = 0
@@ -163,8 +163,8 @@ Public Class ListTests
     Public Sub DeletingTheFirstOrLastListLeavesAWellFormedFile()
         Ui.Run(Sub()
                    StartFresh()
-                   File.WriteAllLines(Path.Combine(Dir(), "data", "thelists.dat"), {"One", "a", "b", "<New List>", "[S]Two", "c", "d", "<New List>", "Three", "e", "f"})
-                   Dim Folders = Path.Combine(Dir(), "data", "folders.dat")
+                   File.WriteAllLines(DataPath("thelists.dat"), {"One", "a", "b", "<New List>", "[S]Two", "c", "d", "<New List>", "Three", "e", "f"})
+                   Dim Folders = DataPath("folders.dat")
                    File.WriteAllLines(Folders, {"^Mine", "One", "Three"})
                    Forms.frmTitle.VocabularyListsAndOptionsToolStripMenuItem.PerformClick()
                    Forms.frmManager.btnDeleteList.PerformClick()
@@ -206,7 +206,7 @@ Public Class ListTests
                        .chkTips.Checked = False
                        .Button2.PerformClick()
                    End With
-                   Dim Dat = File.ReadAllLines(Path.Combine(Dir(), "data", "ams.dat"))
+                   Dim Dat = File.ReadAllLines(DataPath("ams.dat"))
                    Assert.Equal({"DejaVu Sans", "AutoClipArt", "autoclipart", "tips off"}, Dat.Skip(3).Take(4).ToArray())
                    Assert.Equal("DejaVu Sans", PreferredFont)
                    Assert.True(AutoClipArt)
@@ -228,7 +228,7 @@ Public Class ListTests
     Public Sub FolderMadeAndFilledShowsOnlyItsListsInTheChooser()
         Ui.Run(Sub()
                    StartFresh()
-                   File.WriteAllText(Path.Combine(Dir(), "data", "folders.dat"), "")
+                   File.WriteAllText(DataPath("folders.dat"), "")
                    ClickActivity("Study Guide")
                    Forms.frmActivityInfo.Button1.PerformClick()
                    Forms.frmChooseList.Button4.PerformClick()
@@ -247,7 +247,7 @@ Public Class ListTests
                        .btnTakeOut.PerformClick()
                        .Button2.PerformClick()
                    End With
-                   Assert.Equal({"^Science", "Earth Science", "Math Words"}, File.ReadAllLines(Path.Combine(Dir(), "data", "folders.dat")))
+                   Assert.Equal({"^Science", "Earth Science", "Math Words"}, File.ReadAllLines(DataPath("folders.dat")))
                    With Forms.frmChooseList
                        .cmbFolderList.SelectedIndex = .cmbFolderList.FindStringExact("Science")
                        Assert.Equal({"Earth Science (34 words)", "Math Words (25 words)"}, .lstTheLists.Items.Cast(Of String).ToArray())

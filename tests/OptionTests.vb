@@ -4,9 +4,7 @@
 Public Class OptionTests
 
     Private Shared Function Options(ByVal Activity As String, ByVal List As String, Optional ByVal Count As Integer = 0) As frmOptionsWordSearch1
-        StartFresh()
-        ClickActivity(Activity)
-        ChooseListAndWords(List, Count)
+        StartActivity(Activity, List, Count)
         Return Forms.frmOptionsWordSearch1
     End Function
 
@@ -222,9 +220,7 @@ Public Class OptionTests
     <Fact>
     Public Sub RiddleBlackoutWithoutAWordBank()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Riddle Blackout")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Riddle Blackout", "Math Words")
                    Forms.frmChooseRiddle.Button1.PerformClick()
                    Dim Form = Forms.frmOptionsWordSearch1
                    Assert.Equal("No word bank", Form.rbBankC.Text)
@@ -239,9 +235,7 @@ Public Class OptionTests
     <Fact>
     Public Sub HandwritingPracticeWritesTheWordsAndDefinitions()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Handwriting Practice")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Handwriting Practice", "Math Words")
                    Forms.frmHWOptions.chkGiveDef.Checked = True
                    Forms.frmHWOptions.Button1.PerformClick()
                    Dim Sheet = MakeSheet()
@@ -254,9 +248,7 @@ Public Class OptionTests
     <Fact>
     Public Sub RansomNotesAddTheCutOutPage()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Ransom Notes Worksheet")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Ransom Notes Worksheet", "Math Words")
                    Forms.frmRansomOptions.Button1.PerformClick()
                    Dim Sheet = MakeSheet()
                    Assert.Equal("A", ActivityOptions)
@@ -270,9 +262,7 @@ Public Class OptionTests
     <Fact>
     Public Sub ColorInGivesEverySpaceAWordAndColour()
         Ui.Run(Sub()
-                   StartFresh()
-                   ClickActivity("Vocabulary Color-In")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Vocabulary Color-In", "Math Words")
                    Assert.Equal("Garden", Forms.frmChooseColorIn.lstPictures.Text)
                    Forms.frmChooseColorIn.Button1.PerformClick()
                    Dim Sheet = MakeSheet()

@@ -4,7 +4,7 @@
 Public Class RegistrationTests
 
     Private Shared Function DataFile(ByVal Name As String) As Byte()
-        Return File.ReadAllBytes(Path.Combine(Dir(), "data", Name))
+        Return File.ReadAllBytes(DataPath(Name))
     End Function
 
     <Fact>
@@ -94,7 +94,7 @@ Public Class RegistrationTests
     Public Sub TipOfTheDayWrapsPastTheLastTipAndCanBeTurnedOff()
         Ui.Run(Sub()
                    StartFresh()
-                   Dim Count = File.ReadAllLines(Path.Combine(Dir(), "data", "tips.dat")).Count(Function(T) T.Trim() <> "")
+                   Dim Count = File.ReadAllLines(DataPath("tips.dat")).Count(Function(T) T.Trim() <> "")
                    TipNumber = Count
                    DialogHandler = Sub(F)
                                        DialogHandler = Nothing
@@ -102,17 +102,17 @@ Public Class RegistrationTests
                                            Assert.Equal("Tip " & Count & " of " & Count, .lblHeading.Text)
                                            .btnNextTip.PerformClick()
                                            Assert.Equal("Tip 1 of " & Count, .lblHeading.Text)
-                                           Assert.Equal(File.ReadAllLines(Path.Combine(Dir(), "data", "tips.dat"))(0), .lblTip.Text)
+                                           Assert.Equal(File.ReadAllLines(DataPath("tips.dat"))(0), .lblTip.Text)
                                            .chkShowTips.Checked = False
                                            .OK_Button.PerformClick()
                                        End With
                                    End Sub
                    Forms.frmTitle.TipOfTheDayToolStripMenuItem.PerformClick()
-                   Dim Dat = File.ReadAllLines(Path.Combine(Dir(), "data", "ams.dat"))
+                   Dim Dat = File.ReadAllLines(DataPath("ams.dat"))
                    Assert.Equal("tips off", Dat(6))
                    Assert.Equal("2", Dat(7))
                    ' The next start of the program, on a new day, shows no tip.
-                   File.WriteAllLines(Path.Combine(Dir(), "data", "ams.dat"), Dat.Take(11).Concat({"never"}))
+                   File.WriteAllLines(DataPath("ams.dat"), Dat.Take(11).Concat({"never"}))
                    ShowTips = False
                    Forms.frmTitle.Close()
                    Messages.Clear()

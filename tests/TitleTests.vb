@@ -4,7 +4,7 @@
 Public Class TitleTests
 
     Private Shared Function DatLines() As String()
-        Return File.ReadAllLines(Path.Combine(Dir(), "data", "ams.dat"))
+        Return File.ReadAllLines(DataPath("ams.dat"))
     End Function
 
     <Fact>
@@ -12,9 +12,9 @@ Public Class TitleTests
         Ui.Run(Sub()
                    StartFresh()
                    For Each Name In {"ams.dat", "thelists.dat", "buttons.dbf"}
-                       Assert.True(File.Exists(Path.Combine(Dir(), "data", Name)), Name)
+                       Assert.True(File.Exists(DataPath(Name)), Name)
                    Next
-                   Dim Names = File.ReadAllLines(Path.Combine(Dir(), "data", "buttons.dat"))
+                   Dim Names = File.ReadAllLines(DataPath("buttons.dat"))
                    Dim Shown = Forms.frmTitle.Controls.OfType(Of Button).Where(Function(B) B.Visible).Select(Function(B) B.Text).ToList()
                    Assert.Equal(Names.OrderBy(Function(N) N), Shown.OrderBy(Function(N) N))
                    Assert.Equal(37, Forms.frmTitle.Controls.OfType(Of Label).Count(Function(L) L.Text = "*"))
@@ -39,9 +39,7 @@ Public Class TitleTests
         Ui.Run(Sub()
                    Dim Saved = Path.Combine(Path.GetTempPath(), "Unit One.rtf")
                    File.Delete(Saved)
-                   StartFresh()
-                   ClickActivity("Matching Quiz")
-                   ChooseListAndWords("Math Words")
+                   StartActivity("Matching Quiz", "Math Words")
                    Dim Sheet = MakeSheet()
                    Dim Worksheet = Sheet.ActivityBox.Text, Key = Sheet.AnswerBox.Text
                    FileAnswer = Saved

@@ -118,7 +118,7 @@ Friend Module Ui
     Public Sub StartFresh()
         DisposeForms()
         For Each Name In {"ams.dat", "thelists.dat", "buttons.dbf"}
-            File.Delete(Path.Combine(Dir(), "data", Name))
+            File.Delete(DataPath(Name))
         Next
         Messages.Clear()
         Answers.Clear()
@@ -133,18 +133,39 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
-    ''' <summary>From the activity screen on: picks the list and all its words, or its first Count.</summary>
-    Public Sub ChooseListAndWords(ByVal ListName As String, Optional ByVal Count As Integer = 0)
+    Public Function DataPath(ByVal Name As String) As String
+        Return Path.Combine(Dir(), "data", Name)
+    End Function
+
+    ''' <summary>Starts the program afresh and goes through the activity to its chosen words.</summary>
+    Public Sub StartActivity(ByVal Activity As String, ByVal ListName As String, Optional ByVal Count As Integer = 0)
+        StartFresh()
+        ClickActivity(Activity)
+        ChooseListAndWords(ListName, Count)
+    End Sub
+
+    ''' <summary>From the activity screen on: picks the list.</summary>
+    Public Sub ChooseList(ByVal ListName As String)
         Forms.frmActivityInfo.Button1.PerformClick()
         With Forms.frmChooseList
             .lstTheLists.SelectedIndex = .lstTheLists.FindString(ListName)
             .Button1.PerformClick()
         End With
-        If Count = 0 Then Forms.frmChooseWords.Button3.PerformClick()
+    End Sub
+
+    ''' <summary>Marks the first Count words of the list and presses Next.</summary>
+    Public Sub MarkWords(ByVal Count As Integer)
         For I = 0 To Count - 1
             Forms.frmChooseWords.lstWords.SetItemChecked(I, True)
         Next
         Forms.frmChooseWords.Button1.PerformClick()
+    End Sub
+
+    ''' <summary>From the activity screen on: picks the list and all its words, or its first Count.</summary>
+    Public Sub ChooseListAndWords(ByVal ListName As String, Optional ByVal Count As Integer = 0)
+        ChooseList(ListName)
+        If Count = 0 Then Forms.frmChooseWords.Button3.PerformClick()
+        MarkWords(Count)
     End Sub
 
     ''' <summary>Continues from the headings screen and waits for the finished worksheet.</summary>

@@ -6,9 +6,7 @@ Public Class WheelTests
     ''' <summary>Runs Wheel Search on the first Count words of a list; returns the wheel as accepted.</summary>
     Private Shared Function MakeWheel(ByVal Count As Integer, ByVal Either As Boolean, ByRef Sheet As frmWorksheetForm) As frmWheelSearch
         Dim Shown As frmWheelSearch = Nothing
-        StartFresh()
-        ClickActivity("Wheel Search")
-        ChooseListAndWords("Reading Words", Count)
+        StartActivity("Wheel Search", "Reading Words", Count)
         Forms.frmOptionsWordSearch1.rbBankC.Checked = True
         Forms.frmOptionsWordSearch1.rbChoice2.Checked = Either
         Forms.frmOptionsWordSearch1.Button1.PerformClick()
