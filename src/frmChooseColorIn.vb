@@ -47,6 +47,12 @@ Public Class frmChooseColorIn
             Exit Sub
         End If
         ColorInFile = My.Application.Info.DirectoryPath & "\colorin\" & lstPictures.Text
+        ' Every colour of the picture needs a word of its own.
+        Dim Colours As Integer = IO.File.ReadAllLines(ColorInFile & ".cs").Where(Function(L) Trim(L) <> "").Select(Function(L) Val(L)).Distinct().Count()
+        If TotalWords < Colours Then
+            MsgBox("This picture uses " & Trim(Str(Colours)) & " colors, so you must choose at least " & Trim(Str(Colours)) & " words to color it in.")
+            Exit Sub
+        End If
         ' MakeColorIN reloads the words from WordsHold before it tags them with their colours.
         For X As Integer = 1 To TotalWords
             WordsHold(X) = Word(X)

@@ -98,7 +98,7 @@ Public Class frmChooseList
             lstTempFolderHold.Items.Add(G)
             ' In the folder file, a line starting with "^" is a folder name. The lines after it,
             ' up to the next "^" line, name the lists in that folder.
-            If G.Substring(0, 1) = "^" Then
+            If G.StartsWith("^") Then
                 G = G.Substring(1, Len(G) - 1)
                 cmbFolderList.Items.Add(G)
             End If
@@ -109,11 +109,12 @@ Public Class frmChooseList
                 If CurFolder = Me.cmbFolderList.Items(Me.X) Then
                     ' Setting SelectedIndex raises SelectedIndexChanged. The Startup flag makes
                     ' that first event skip GetLists, since Load calls it itself. If CurFolder is
-                    ' not found, nothing is selected.
+                    ' not found, all lists are shown.
                     Me.cmbFolderList.SelectedIndex = Me.X
                     Exit For
                 End If
             Next Me.X
+            If Me.X = Me.cmbFolderList.Items.Count Then Me.cmbFolderList.SelectedIndex = 0
         Else : Me.cmbFolderList.SelectedIndex = 0
         End If
 
@@ -158,7 +159,7 @@ Public Class frmChooseList
             'First get the list of lists in that folder
             For Cntr = 0 To lstTempFolderHold.Items.Count - 1
                 H = lstTempFolderHold.Items.Item(Cntr)
-                If H.Substring(0, 1) = "^" Then
+                If H.StartsWith("^") Then
                     H = H.Substring(1, Len(H) - 1)
                     If H = cmbFolderList.Text Then Exit For
                 End If
@@ -169,7 +170,7 @@ Public Class frmChooseList
             If Cntr <= Me.lstTempFolderHold.Items.Count - 1 Then
                 Do Until Cntr > (Me.lstTempFolderHold.Items.Count - 1)
                     H = lstTempFolderHold.Items.Item(Cntr)
-                    If H.Substring(0, 1) = "^" Then Exit Do
+                    If H.StartsWith("^") Then Exit Do
                     lstTempFolderList.Items.Add(H)
                     Cntr = Cntr + 1
                 Loop
@@ -313,6 +314,7 @@ Public Class frmChooseList
             X = X + 1
             If X > 1000 Then
                 MsgBox("There are over 1000 words on this list. The current size limit per list is 1000. Only the first 1000 will be used.")
+                X = X - 1
                 Exit For
             End If
             ' Whitespace-only lines drop the whole pair and the slot is reused; truly empty lines

@@ -265,6 +265,7 @@ Public Class frmChooseList2
             X = X + 1
             If X > 1000 Then
                 MsgBox("There are over 1000 words on this list. The current size limit per list is 1000. Only the first 1000 will be used.")
+                X = X - 1
                 Exit For
             End If
             If Trim(lstTempHold.Items.Item(Z)) = "" Or Trim(lstTempHold.Items.Item(Z + 1)) = "" Then
@@ -364,11 +365,12 @@ Public Class frmChooseList2
                 Do While X < lstTempFolderList.Items.Count
                     If lstTempFolderList.Items.Item(X) = ListName Then
                         lstTempFolderList.Items.RemoveAt(X)
+                        X = X - 1
                     End If
                     X = X + 1
                 Loop
 
-                Dim strmwriter As New System.IO.StreamWriter(FolderPath)
+                Dim strmwriter As New System.IO.StreamWriter(FolderPath, False, System.Text.Encoding.Default)
                 For X = 0 To lstTempFolderList.Items.Count - 1
                     strmwriter.WriteLine(lstTempFolderList.Items.Item(X))
                 Next
@@ -426,7 +428,7 @@ Public Class frmChooseList2
         Next
 
         If YesSave = True Then
-            Dim strmwriter As New System.IO.StreamWriter(FolderPath)
+            Dim strmwriter As New System.IO.StreamWriter(FolderPath, False, System.Text.Encoding.Default)
             For Y = 0 To lstTempHold2.Items.Count - 1
                 strmwriter.WriteLine(lstTempHold2.Items.Item(X))
             Next

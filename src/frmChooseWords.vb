@@ -64,7 +64,7 @@ Public Class frmChooseWords
         ' Every loaded word is added, so this total equals TotalWords on entry.
         Label2.Text = "Total words on this list useable for this activity: " & Trim(Str(lstWords.Items.Count))
         ' Lists of 20 words or fewer start fully marked.
-        If lstWords.Items.Count <= 20 Then Button3.PerformClick()
+        If lstWords.Items.Count <= 20 Then Button3_Click(Button3, EventArgs.Empty)
 
     End Sub
 

@@ -146,10 +146,10 @@ ValidateList:
         Dim found As Boolean = False
 
         For X = 0 To TheList.Items.Count - 1
-            If LCase(TheList.Items(X)) = LCase(WordBox.Text) Then
+            If LCase(TheList.Items(X)) = LCase(Trim(WordBox.Text)) Then
                 found = True
             End If
-            If LCase(DefHold.Items(X)) = LCase(DefBox.Text) And WordsOnly = False Then
+            If LCase(DefHold.Items(X)) = LCase(Trim(DefBox.Text)) And WordsOnly = False Then
                 found = True
             End If
         Next
@@ -251,7 +251,7 @@ ValidateList:
                 lstDataHold.Items.Clear()
 
                 Dim R As System.IO.StreamReader
-                R = New System.IO.StreamReader(ListPath)
+                R = New System.IO.StreamReader(ListPath, System.Text.Encoding.Default)
 
                 Do While R.Peek <> -1
                     lstDataHold.Items.Add(R.ReadLine)

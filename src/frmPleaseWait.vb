@@ -605,8 +605,8 @@ Public Class frmPleaseWait
             X50(Z) = True : ERFRF(X) = Trim(Str(Z)) : ERFRF2(Z) = X : ERFRF3(X) = Val(UUU(Z)) : RE = RE + 1
         Next X
         ' Leftover spaces are attached to a random word of the same colour. The search ends only
-        ' if such a word exists, which the first pass provides when TotalWords is at least the
-        ' number of colours used.
+        ' if such a word exists, which the first pass provides because frmChooseColorIn asks for
+        ' at least as many words as colours used.
         If RE < RD Then
             For X = RE + 1 To RD
                 Z = Int(Rnd() * RD + 1)
@@ -1338,6 +1338,8 @@ Public Class frmPleaseWait
         ' OpenWorkSheet makes the worksheet form visible. It is hidden again before MakeActivity
         ' and shown only after both boxes are filled.
         frmWorksheetForm.Hide() : Me.Focus() : OpenWorkSheet() : frmWorksheetForm.Visible = False : Me.Focus() : MakeActivity()
+        ' A crossword or snake search that failed has closed this form and gone back to the title.
+        If Me.IsDisposed Then Exit Sub
         ' Both carets go back to the start so each view opens at the top.
         frmWorksheetForm.ActivityBox.Select(0, 0) : frmWorksheetForm.AnswerBox.Select(0, 0)
         frmWorksheetForm.Show() : Me.Close()
@@ -2027,7 +2029,7 @@ Public Class frmPleaseWait
                 For X = 1 To Len(CTX) - 2
                     If Mid(CTX, X, 3) = "sch" Then
                         If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 2) & "sc" & Right(CTX, Len(CTX) - X - 1)
+                            CTX = Left(CTX, X - 1) & "sc" & Right(CTX, Len(CTX) - X - 2)
                             Exit For
                         Else
                             CTX = Left(CTX, X - 3) & "sc"

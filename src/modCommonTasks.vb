@@ -448,7 +448,7 @@ Module modCommonTasks
         ' A LineNumber past the last line read is stored but never written, because the write loop
         ' stops at X - 1.
         DataArray(LineNumber) = ChangeString
-        SWrite = New StreamWriter(My.Application.Info.DirectoryPath & "\data\ams.dat")
+        SWrite = New StreamWriter(My.Application.Info.DirectoryPath & "\data\ams.dat", False, System.Text.Encoding.Default)
         For L As Integer = 1 To X - 1
             SWrite.WriteLine(DataArray(L))
         Next L

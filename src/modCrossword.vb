@@ -196,12 +196,13 @@ LoopStart:
                             stemp = True
                             Do While Len(dtext) > LineLength
                                 ' The line breaks at the last space within the first 50
-                                ' characters. That space stays at the end of dline, and the next
-                                ' line starts after it.
+                                ' characters, or after the 50th when there is none. That space
+                                ' stays at the end of dline, and the next line starts after it.
                                 BreakAt = Len(Microsoft.VisualBasic.Left(dtext, LineLength))
                                 Do While BreakAt >= 1
                                     If Mid(dtext, BreakAt, 1) = " " Then Exit Do Else BreakAt = BreakAt - 1
                                 Loop
+                                If BreakAt = 0 Then BreakAt = LineLength
                                 dline = Microsoft.VisualBasic.Left(dtext, BreakAt)
                                 dtext = dtext.Substring(BreakAt, Len(dtext) - BreakAt)
                                 If stemp = False Then dline = fline & dline

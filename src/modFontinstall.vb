@@ -24,9 +24,8 @@ Module modFontinstall
       Dim tFileTemp As String = tFileOrginal.Substring(0, Len(tFileOrginal) - 3) & "FOT"
       Dim cSource As New FileInfo(tFileOrginal)
       Dim cFileNew As New FileInfo(tFileNew)
-      ' An existing copy ends the routine, so later runs never overwrite it.
-      If cFileNew.Exists = True Then Exit Sub
-      cSource.CopyTo(tFileNew)
+      ' An existing copy is kept, and the font is still added below.
+      If cFileNew.Exists = False Then cSource.CopyTo(tFileNew)
       Dim lret As Integer = CreateScalableFontResource(0, tFileTemp, tFileNew, String.Empty)
       Dim LastError As Integer = Marshal.GetLastWin32Error
       lret = AddFontResource(tFileOrginal)

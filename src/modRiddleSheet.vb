@@ -97,7 +97,7 @@ NextAnswerLetter:
                     End While
                     LetterUsed(Y) = True
                     For Z = 1 To Len(Word(AnswerWord(Y)))
-                        If UCase(Mid(Word(AnswerWord(Y)), Z, 1)) = G Then
+                        If UCase(Mid(Word(AnswerWord(Y)), Z, 1)) = G And LetterPosition(AnswerWord(Y), Z) = 0 Then
                             LetterPosition(AnswerWord(Y), Z) = Counter
                             LetterNumber(X) = Counter
                             Counter += 1

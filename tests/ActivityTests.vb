@@ -94,6 +94,17 @@ Public Class ActivityTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SpellingQuizMisspellsAWordBeginningWithSch()
+        Ui.Run(Sub()
+                   StartActivity("Spelling Quiz", "Spelling List 1")
+                   ' As on a teacher's own list; only the "sch" rule gives "schwa" a third misspelling.
+                   Word(1) = "schwa"
+                   Dim Sheet = MakeSheet()
+                   Assert.Contains(". scwa", Sheet.ActivityBox.Text)
+               End Sub)
+    End Sub
+
     <Theory>
     <InlineData("Fill-In Quiz")>
     <InlineData("Matching Quiz")>
@@ -154,15 +165,21 @@ Public Class RiddleAndOptionTests
     End Sub
 
     <Theory>
-    <InlineData("Riddle Worksheet")>
-    <InlineData("Scramble W/ Riddle")>
-    Public Sub RiddleSheetCarriesTheChosenRiddle(ByVal Activity As String)
+    <InlineData("Riddle Worksheet", 1)>
+    <InlineData("Scramble W/ Riddle", 0)>
+    Public Sub RiddleSheetCarriesTheChosenRiddle(ByVal Activity As String, ByVal Count As Integer)
         Ui.Run(Sub()
-                   StartActivity(Activity, "Math Words")
+                   StartActivity(Activity, "Math Words", Count)
                    Forms.frmChooseRiddle.Button1.PerformClick()
                    Dim Sheet = MakeSheet()
                    Assert.Contains("The Riddle: What has keys but cannot open a single lock?", Sheet.ActivityBox.Text)
                    Assert.Contains("A piano", Sheet.AnswerBox.Text)
+                   ' Every symbol of the answer stands in a word, even for the second A of "A piano"
+                   ' when "angle" is the only word.
+                   Dim Answer = Sheet.ActivityBox.Text.LastIndexOf("The Answer: ")
+                   For Each Symbol In Sheet.ActivityBox.Text.Substring(Answer).Where(Function(C) AscW(C) > 508 AndAlso AscW(C) < 1057)
+                       Assert.True(Sheet.ActivityBox.Text.Substring(0, Answer).Contains(Symbol), "No word holds " & Symbol)
+                   Next
                End Sub)
     End Sub
 

@@ -228,7 +228,8 @@ Public Class ListTests
     Public Sub FolderMadeAndFilledShowsOnlyItsListsInTheChooser()
         Ui.Run(Sub()
                    StartFresh()
-                   File.WriteAllText(DataPath("folders.dat"), "")
+                   ' A blank line in the folder file is passed over.
+                   File.WriteAllText(DataPath("folders.dat"), vbCrLf)
                    ClickActivity("Study Guide")
                    Forms.frmActivityInfo.Button1.PerformClick()
                    Forms.frmChooseList.Button4.PerformClick()

@@ -30,6 +30,29 @@ Public Class OptionTests
     End Sub
 
     <Fact>
+    Public Sub CrosswordBreaksLongCluesAndGoesBackToTheTitleWhenItFails()
+        Ui.Run(Sub()
+                   ' A clue with no space among its first 50 characters is broken after the 50th.
+                   Dim Form = Options("Crossword Puzzle", "Math Words")
+                   Form.rbBankB.Checked = True
+                   For N = 1 To TotalWords
+                       Definition(N) = "see-the-" & Word(N) & "-entry-in-the-glossary-at-the-back-of-the-book"
+                   Next
+                   Form.Button1.PerformClick()
+                   Forms.frmCrosswordoptions1.Button1.PerformClick()
+                   Assert.Contains("see-the-", MakeSheet().ActivityBox.Text)
+                   ' One word crosses nothing: the puzzle fails and no empty sheet follows.
+                   Options("Crossword Puzzle", "Math Words", 1).Button1.PerformClick()
+                   Forms.frmCrosswordoptions1.Button1.PerformClick()
+                   Forms.frmFormatHeadings.Button1.PerformClick()
+                   WaitFor(Function() Application.OpenForms.OfType(Of frmPleaseWait).Count = 0)
+                   Assert.Contains("unable to make this puzzle", String.Join("|", Messages))
+                   Assert.False(Application.OpenForms.OfType(Of frmWorksheetForm).Any(Function(W) W.Visible))
+                   Assert.True(Forms.frmTitle.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MultipleChoiceQuizAsksTheDefinitionAndOffersWords()
         Ui.Run(Sub()
                    Dim Form = Options("Multiple Choice Quiz", "Math Words")
@@ -269,6 +292,22 @@ Public Class OptionTests
                    Dim Spaces = File.ReadAllLines(ColorInFile & ".cs").Count(Function(L) L.Trim() <> "")
                    Assert.Equal(Spaces, Sheet.AnswerBox.Lines.Count(Function(L) L Like "Space [#]* -- (*)-*"))
                    Assert.Contains("(Space # ", Sheet.ActivityBox.Text)
+                   ' A picture of eight colours needs eight words.
+                   Dim Pictures = Path.Combine(Dir(), "colorin")
+                   File.Copy(Path.Combine(Pictures, "Garden.jpg"), Path.Combine(Pictures, "Rainbow.jpg"), True)
+                   File.WriteAllLines(Path.Combine(Pictures, "Rainbow.cs"), Enumerable.Range(1, 8).Select(Function(N) CStr(N)))
+                   Try
+                       StartActivity("Vocabulary Color-In", "Math Words", 5)
+                       With Forms.frmChooseColorIn
+                           .lstPictures.SelectedIndex = .lstPictures.FindStringExact("Rainbow")
+                           .Button1.PerformClick()
+                           Assert.Contains("This picture uses 8 colors, so you must choose at least 8 words to color it in.", Messages)
+                           Assert.True(.Visible)
+                       End With
+                   Finally
+                       File.Delete(Path.Combine(Pictures, "Rainbow.jpg"))
+                       File.Delete(Path.Combine(Pictures, "Rainbow.cs"))
+                   End Try
                End Sub)
     End Sub
 End Class
