@@ -304,7 +304,7 @@ Public Class frmChooseWords
     ''' <summary>
     ''' Refreshes the marked count after a mouse or spacebar change.
     ''' </summary>
-    Private Sub lstWords_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWords.SelectedIndexChanged
+    Private Sub lstWords_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWords.SelectedIndexChanged, lstWords.MouseUp, lstWords.KeyUp
         Label1.Text = "Total Words Marked: " & Trim(Str(lstWords.CheckedItems.Count))
     End Sub
 

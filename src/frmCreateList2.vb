@@ -198,7 +198,7 @@ ValidateList:
     End Sub
 
     Private Sub EditWord()
-        If Not (Trim(WordBox.Text) = "") And Not (Trim(DefBox.Text) = "") And WordsOnly = False Then
+        If Not (Trim(WordBox.Text) = "") And (Not (Trim(DefBox.Text) = "") Or WordsOnly = True) Then
             ' Both boxes are about to be overwritten with the selected entry, so any unsaved
             ' typing would be lost.
             If MsgBoxResult.Yes = MsgBox("Do you want to add your currently typed word before you edit this other one?", MsgBoxStyle.YesNo) Then

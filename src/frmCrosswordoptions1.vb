@@ -102,7 +102,7 @@ Public Class frmCrosswordoptions1
     ''' Cases follow the order of ColorList.Items in the designer, so reordering that list needs the
     ''' same change here. Any other index, such as -1, keeps the previous colour but still redraws.
     ''' </summary>
-    Private Sub ColorList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorList.Click
+    Private Sub ColorList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorList.Click, ColorList.KeyUp
         Select Case ColorList.SelectedIndex
             Case 0
                 CWColor = Color.Black

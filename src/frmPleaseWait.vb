@@ -437,6 +437,8 @@ Public Class frmPleaseWait
         Dim BX(4) As String, BQ As Boolean, W, L, N As Integer
         Dim DK(63) As Boolean
         Dim F, H2 As Integer
+        ' The text length before the quiz, so the tab stops set at the end apply only to the quiz.
+        H2 = frmWorksheetForm.ActivityBox.TextLength
         FindBiggestWordNumber()
         For L = 1 To TotalWords
             GetWordNumber()
@@ -485,7 +487,7 @@ Public Class frmPleaseWait
                 Select Case Y
                     Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & BX(Y)
                     Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & BX(Y)
-                        If Len(BiggestWordNumber) > 15 Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                        If Len(Word(BiggestWordNumber)) > 15 Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
                         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
                     Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & BX(Y)
                     Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & BX(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
@@ -772,7 +774,7 @@ Public Class frmPleaseWait
                     LC = LC & "Same, "
                 End If
             Next Y
-            LC.Substring(0, LC.Length - 1) : LC = "Hint: " & LC
+            LC = LC.Substring(0, LC.Length - 2) : LC = "Hint: " & LC
             frmWorksheetForm.ActivityBox.SelectionFont = WSFont3
             frmWorksheetForm.ActivityBox.SelectedText = Trim(Str(X)) & ")   "
             frmWorksheetForm.ActivityBox.SelectionFont = WSFont4
@@ -1130,7 +1132,7 @@ Public Class frmPleaseWait
                 End Select
                 Select Case Y
                     Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & BX(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
-                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & BX(Y) : If Len(BiggestWordNumber) > 15 Or ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & BX(Y) : If Len(Word(BiggestWordNumber)) > 15 Or ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
                         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
                     Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & BX(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
                     Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & BX(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
@@ -1379,7 +1381,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "f" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "f"
+                            CTX = Left(CTX, X - 1) & "f"
                             Exit For
                         End If
                     End If
@@ -1391,7 +1393,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "k"
+                            CTX = Left(CTX, X - 1) & "k"
                             Exit For
                         End If
                     End If
@@ -1403,7 +1405,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "c"
+                            CTX = Left(CTX, X - 1) & "c"
                             Exit For
                         End If
                     End If
@@ -1442,7 +1444,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ei" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ei"
+                            CTX = Left(CTX, X - 1) & "ei"
                             Exit For
                         End If
                     End If
@@ -1454,7 +1456,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ie" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ie"
+                            CTX = Left(CTX, X - 1) & "ie"
                             Exit For
                         End If
                     End If
@@ -1466,7 +1468,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X) & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1)
+                            CTX = Left(CTX, X)
                             Exit For
                         End If
                     End If
@@ -1478,7 +1480,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ia" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ia"
+                            CTX = Left(CTX, X - 1) & "ia"
                             Exit For
                         End If
                     End If
@@ -1490,7 +1492,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ai" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ai"
+                            CTX = Left(CTX, X - 1) & "ai"
                             Exit For
                         End If
                     End If
@@ -1502,7 +1504,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "uo" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "uo"
+                            CTX = Left(CTX, X - 1) & "uo"
                             Exit For
                         End If
                     End If
@@ -1514,7 +1516,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ou"
+                            CTX = Left(CTX, X - 1) & "ou"
                             Exit For
                         End If
                     End If
@@ -1526,7 +1528,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "oi" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "oi"
+                            CTX = Left(CTX, X - 1) & "oi"
                             Exit For
                         End If
                     End If
@@ -1551,7 +1553,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ee" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ee"
+                            CTX = Left(CTX, X - 1) & "ee"
                             Exit For
                         End If
                     End If
@@ -1563,7 +1565,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ou"
+                            CTX = Left(CTX, X - 1) & "ou"
                             Exit For
                         End If
                     End If
@@ -1575,7 +1577,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "au" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "au"
+                            CTX = Left(CTX, X - 1) & "au"
                             Exit For
                         End If
                     End If
@@ -1587,7 +1589,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ea" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ea"
+                            CTX = Left(CTX, X - 1) & "ea"
                             Exit For
                         End If
                     End If
@@ -1646,7 +1648,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ck" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ck"
+                            CTX = Left(CTX, X - 1) & "ck"
                             Exit For
                         End If
                     End If
@@ -1682,7 +1684,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "f" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "f"
+                            CTX = Left(CTX, X - 1) & "f"
                             Exit For
                         End If
                     End If
@@ -1694,7 +1696,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "k"
+                            CTX = Left(CTX, X - 1) & "k"
                             Exit For
                         End If
                     End If
@@ -1706,7 +1708,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "c"
+                            CTX = Left(CTX, X - 1) & "c"
                             Exit For
                         End If
                     End If
@@ -1742,7 +1744,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ei" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ei"
+                            CTX = Left(CTX, X - 1) & "ei"
                             Exit For
                         End If
                     End If
@@ -1754,7 +1756,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ie" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ie"
+                            CTX = Left(CTX, X - 1) & "ie"
                             Exit For
                         End If
                     End If
@@ -1766,7 +1768,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X) & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1)
+                            CTX = Left(CTX, X)
                             Exit For
                         End If
                     End If
@@ -1778,7 +1780,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ia" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ia"
+                            CTX = Left(CTX, X - 1) & "ia"
                             Exit For
                         End If
                     End If
@@ -1790,7 +1792,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ai" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ai"
+                            CTX = Left(CTX, X - 1) & "ai"
                             Exit For
                         End If
                     End If
@@ -1802,7 +1804,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "uo" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "uo"
+                            CTX = Left(CTX, X - 1) & "uo"
                             Exit For
                         End If
                     End If
@@ -1814,7 +1816,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ou"
+                            CTX = Left(CTX, X - 1) & "ou"
                             Exit For
                         End If
                     End If
@@ -1826,7 +1828,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "oi" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "oi"
+                            CTX = Left(CTX, X - 1) & "oi"
                             Exit For
                         End If
                     End If
@@ -1850,7 +1852,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ee" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ee"
+                            CTX = Left(CTX, X - 1) & "ee"
                             Exit For
                         End If
                     End If
@@ -1862,7 +1864,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ou"
+                            CTX = Left(CTX, X - 1) & "ou"
                             Exit For
                         End If
                     End If
@@ -1874,7 +1876,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "au" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "au"
+                            CTX = Left(CTX, X - 1) & "au"
                             Exit For
                         End If
                     End If
@@ -1886,7 +1888,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ea" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ea"
+                            CTX = Left(CTX, X - 1) & "ea"
                             Exit For
                         End If
                     End If
@@ -1934,7 +1936,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ck" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ck"
+                            CTX = Left(CTX, X - 1) & "ck"
                             Exit For
                         End If
                     End If
@@ -1958,7 +1960,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "se" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "se"
+                            CTX = Left(CTX, X - 1) & "se"
                             Exit For
                         End If
                     End If
@@ -1984,7 +1986,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "r" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "r"
+                            CTX = Left(CTX, X - 1) & "r"
                             Exit For
                         End If
                     End If
@@ -1996,7 +1998,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "g" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "g"
+                            CTX = Left(CTX, X - 1) & "g"
                             Exit For
                         End If
                     End If
@@ -2008,7 +2010,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2)
+                            CTX = Left(CTX, X - 1)
                             Exit For
                         End If
                     End If
@@ -2020,7 +2022,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "ow" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "ow"
+                            CTX = Left(CTX, X - 1) & "ow"
                             Exit For
                         End If
                     End If
@@ -2044,7 +2046,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "n" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "n"
+                            CTX = Left(CTX, X - 1) & "n"
                             Exit For
                         End If
                     End If
@@ -2056,7 +2058,7 @@ Public Class frmPleaseWait
                             CTX = Left(CTX, X - 1) & "q" & Right(CTX, Len(CTX) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 2) & "q"
+                            CTX = Left(CTX, X - 1) & "q"
                             Exit For
                         End If
                     End If
@@ -2076,7 +2078,7 @@ Public Class frmPleaseWait
             Case 1 : Randomize() : X = Int(Rnd() * (Len(R) - 2) + 2) : R = Left(R, X - 2) + Mid(R, X, 1) + Mid(R, X - 1, 1) + Right(R, Len(R) - X)
             Case 2 : Randomize() : X = Int(Rnd() * (Len(R) - 1) + 2) : R = Left(R, X - 1) + Right(R, Len(R) - X)
             Case 3 : Randomize() : X = Int(Rnd() * (Len(R) - 1) + 2) : R = Left(R, X) + Chr(Int(Rnd() * 26 + 97)) + Right(R, Len(R) - X)
-            Case 4 : Randomize() : X = Int(Rnd() * (Len(R) - 1) + 2) : R = Left(R, X - 1) + Chr(Int(Rnd() * 26 + 96)) + Right(R, Len(R) - X)
+            Case 4 : Randomize() : X = Int(Rnd() * (Len(R) - 1) + 2) : R = Left(R, X - 1) + Chr(Int(Rnd() * 26 + 97)) + Right(R, Len(R) - X)
         End Select
         CurrentWord = R
     End Sub

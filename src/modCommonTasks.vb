@@ -383,7 +383,7 @@ Module modCommonTasks
     Public Sub ShuffleMe(ByRef G As String)
         'Scrambles letters of words
 
-        Dim RandomGen As New Random()
+        Static RandomGen As New Random()
         Dim SplitArray() As String
         Dim strArray() As Char
         Dim i, rndInt As Integer

@@ -28,7 +28,7 @@ Module modFontinstall
       If cFileNew.Exists = False Then cSource.CopyTo(tFileNew)
       Dim lret As Integer = CreateScalableFontResource(0, tFileTemp, tFileNew, String.Empty)
       Dim LastError As Integer = Marshal.GetLastWin32Error
-      lret = AddFontResource(tFileOrginal)
+      lret = AddFontResource(tFileNew)
       ' A result above zero means fonts were added. The broadcast tells open windows that the font
       ' list changed.
       If lret > 0 Then SendMessage(HWND_BROADCAST, WM_FONTCHANGE, 0, 0)
