@@ -557,9 +557,9 @@ Public Class frmPleaseWait
     ''' </summary>
     Private Sub MakeColorIN()
         frmWorksheetForm.ActivityBox.SelectionAlignment = HorizontalAlignment.Center
-        Dim ERFRF2(), UUU() As Integer
-        Dim RD, RE As Integer
-        Dim X50() As Boolean
+        Dim SpaceWord(), SpaceColor() As Integer
+        Dim SpaceCount, SpacesGiven As Integer
+        Dim SpaceTaken() As Boolean
         Dim ColorinPic As New Bitmap((ColorInFile & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         Clipboard.SetDataObject(ColorinPic)
         ' Create a DataFormats.Format object to represent the Bitmap format.
@@ -568,59 +568,60 @@ Public Class frmPleaseWait
         frmWorksheetForm.ActivityBox.Paste(preferredFormat)
         frmWorksheetForm.ActivityBox.SelectedText = vbLf
         Dim StrInput As StreamReader
-        ' The arrays hold 50 entries, so a map may number at most 50 spaces. ERFRF(word) lists a
-        ' word's space numbers, ERFRF2(space) gives the word for a space, and ERFRF3(word) gives
-        ' the word's colour.
-        Dim ERFRF(50) As String, ERFRF3(50) As Integer
-        ReDim ERFRF2(50), UUU(50), X50(50)
-        Array.Clear(ERFRF, 0, ERFRF.Length) : Array.Clear(X50, 0, X50.Length) : Array.Clear(ERFRF3, 0, ERFRF3.Length) : Array.Clear(ERFRF2, 0, ERFRF2.Length)
+        ' The arrays hold 50 entries, so a map may number at most 50 spaces. WordSpaces(word) lists
+        ' a word's space numbers, SpaceWord(space) gives the word for a space, and WordColor(word)
+        ' gives the word's colour.
+        Dim WordSpaces(50) As String, WordColor(50) As Integer
+        ReDim SpaceWord(50), SpaceColor(50), SpaceTaken(50)
+        Array.Clear(WordSpaces, 0, WordSpaces.Length) : Array.Clear(SpaceTaken, 0, SpaceTaken.Length) : Array.Clear(WordColor, 0, WordColor.Length) : Array.Clear(SpaceWord, 0, SpaceWord.Length)
         StrInput = New StreamReader(ColorInFile & ".cs")
         Y = 1
         Do Until StrInput.Peek = -1
             G = StrInput.ReadLine
-            If Trim(G) <> "" Then UUU(Y) = Val(G) : Y = Y + 1
+            If Trim(G) <> "" Then SpaceColor(Y) = Val(G) : Y = Y + 1
         Loop
         StrInput.Close()
-        RD = Y - 1
+        SpaceCount = Y - 1
         ' Every word needs at least one space, so the word count is capped at the number of
         ' spaces.
-        If TotalWords > RD Then TotalWords = RD
+        If TotalWords > SpaceCount Then TotalWords = SpaceCount
         Y = 1 : X = 1
         ' First pass: for each colour 1..8, the first space of that colour gets its own word. This
         ' way every colour in the picture is reached by some word.
         Do While X < 9
-            For Z = 1 To RD
-                If UUU(Z) = X Then Exit For
+            For Z = 1 To SpaceCount
+                If SpaceColor(Z) = X Then Exit For
             Next Z
-            ' When no space has colour X, the For loop leaves Z = RD + 1. That UUU entry is still
-            ' 0 (as long as RD is below 50), so the test fails and nothing is assigned.
-            If UUU(Z) = X Then
-                ERFRF(Y) = Trim(Str(Z)) : ERFRF2(Z) = Y : ERFRF3(Y) = Val(UUU(Z)) : X50(Z) = True : Y = Y + 1
+            ' When no space has colour X, the For loop leaves Z = SpaceCount + 1. That SpaceColor
+            ' entry is still 0 (as long as SpaceCount is below 50), so the test fails and nothing is
+            ' assigned.
+            If SpaceColor(Z) = X Then
+                WordSpaces(Y) = Trim(Str(Z)) : SpaceWord(Z) = Y : WordColor(Y) = SpaceColor(Z) : SpaceTaken(Z) = True : Y = Y + 1
             End If
             X = X + 1
         Loop
-        RE = Y - 1
+        SpacesGiven = Y - 1
         ' Each remaining word takes one random space that is still unassigned.
         For X = Y To TotalWords
-            Z = Int(Rnd() * RD + 1)
-            Do While X50(Z) = True : Z = Int(Rnd() * RD + 1) : Loop
-            X50(Z) = True : ERFRF(X) = Trim(Str(Z)) : ERFRF2(Z) = X : ERFRF3(X) = Val(UUU(Z)) : RE = RE + 1
+            Z = Int(Rnd() * SpaceCount + 1)
+            Do While SpaceTaken(Z) = True : Z = Int(Rnd() * SpaceCount + 1) : Loop
+            SpaceTaken(Z) = True : WordSpaces(X) = Trim(Str(Z)) : SpaceWord(Z) = X : WordColor(X) = SpaceColor(Z) : SpacesGiven = SpacesGiven + 1
         Next X
         ' Leftover spaces are attached to a random word of the same colour. The search ends only
         ' if such a word exists, which the first pass provides because frmChooseColorIn asks for
         ' at least as many words as colours used.
-        If RE < RD Then
-            For X = RE + 1 To RD
-                Z = Int(Rnd() * RD + 1)
-                Do While X50(Z) = True
-                    Z = Int(Rnd() * RD + 1)
+        If SpacesGiven < SpaceCount Then
+            For X = SpacesGiven + 1 To SpaceCount
+                Z = Int(Rnd() * SpaceCount + 1)
+                Do While SpaceTaken(Z) = True
+                    Z = Int(Rnd() * SpaceCount + 1)
                 Loop
-                X50(Z) = True
+                SpaceTaken(Z) = True
                 Y = Int(Rnd() * TotalWords + 1)
-                Do While ERFRF3(Y) <> Val(UUU(Z))
+                Do While WordColor(Y) <> SpaceColor(Z)
                     Y = Int(Rnd() * TotalWords + 1)
                 Loop
-                ERFRF(Y) = ERFRF(Y) & ", " & Trim(Str(Z)) : ERFRF2(Z) = Y
+                WordSpaces(Y) = WordSpaces(Y) & ", " & Trim(Str(Z)) : SpaceWord(Z) = Y
             Next
         End If
         For X = 1 To TotalWords
@@ -629,7 +630,7 @@ Public Class frmPleaseWait
             Word(X) = WordsHold(X)
         Next X
         For X = 1 To TotalWords
-            Select Case ERFRF3(X)
+            Select Case WordColor(X)
                 Case 1 : G = "(BLUE)-"
                 Case 2 : G = "(YELLOW)-"
                 Case 3 : G = "(ORANGE)-"
@@ -652,12 +653,12 @@ Public Class frmPleaseWait
             X = Wordnumber
             frmWorksheetForm.ActivityBox.SelectedText = vbLf
             frmWorksheetForm.ActivityBox.SelectionFont = WSFont
-            frmWorksheetForm.ActivityBox.SelectedText = "(Space # " & ERFRF(X) & ") " & Definition(X)
+            frmWorksheetForm.ActivityBox.SelectedText = "(Space # " & WordSpaces(X) & ") " & Definition(X)
         Next Y
         ' The key runs by space number and names the tagged word for each space, so it also shows
         ' the colour.
-        For X = 1 To RD
-            frmWorksheetForm.AnswerBox.SelectedText = "Space #" & Trim(Str(X)) & " -- " & Word(ERFRF2(X)) & vbLf
+        For X = 1 To SpaceCount
+            frmWorksheetForm.AnswerBox.SelectedText = "Space #" & Trim(Str(X)) & " -- " & Word(SpaceWord(X)) & vbLf
         Next X
     End Sub
     Private Sub MakeWheelSearch()
