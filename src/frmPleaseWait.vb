@@ -109,16 +109,16 @@ Public Class frmPleaseWait
     ''' recover the answer.
     ''' </summary>
     Private Sub MakeRiddleBlackOut()
-        Dim ChosenWSN(), U() As Integer
-        Dim ChosenX() As Boolean
-        Dim BR As Boolean
+        Dim InsertAt(), WordAt() As Integer
+        Dim InWord() As Boolean
+        Dim BreakDue As Boolean
         ' These arrays have 1000 slots, so TotalWords and the length of the combined letter string
         ' H must both stay within 1000.
-        ReDim ChosenWSN(1000)
-        ReDim U(1000)
-        ReDim ChosenX(1000)
-        Array.Clear(ChosenWSN, 0, ChosenWSN.Length)
-        Array.Clear(U, 0, U.Length)
+        ReDim InsertAt(1000)
+        ReDim WordAt(1000)
+        ReDim InWord(1000)
+        Array.Clear(InsertAt, 0, InsertAt.Length)
+        Array.Clear(WordAt, 0, WordAt.Length)
         WSFont = New Font(pFC.Families(1).Name, 14, FontStyle.Regular)
         WSFont2 = New Font(PreferredFont, 12, FontStyle.Regular)
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
@@ -132,46 +132,46 @@ Public Class frmPleaseWait
         For X = 1 To TotalWords
             ' The insert position is in 1..Len(TheAnswer). Several words may draw the same
             ' position; they are then spliced in the order they were drawn.
-            ChosenWSN(X) = Int(Rnd() * Len(TheAnswer) + 1)
+            InsertAt(X) = Int(Rnd() * Len(TheAnswer) + 1)
             GetWordNumber()
-            U(X) = Wordnumber
+            WordAt(X) = Wordnumber
             frmWorksheetForm.AnswerBox.SelectionFont = WSFont
             frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ")   " & Word(Wordnumber) & vbLf & vbLf
         Next X
         H = ""
-        Array.Clear(ChosenX, 0, ChosenX.Length)
+        Array.Clear(InWord, 0, InWord.Length)
         For X = 1 To Len(TheAnswer)
             ' Spaces and . ! , ? are dropped from the answer so the letter string runs unbroken.
             If Mid(G, X, 1) <> " " And Mid(G, X, 1) <> "." And Mid(G, X, 1) <> "!" And Mid(G, X, 1) <> "," And Mid(G, X, 1) <> "?" Then H = H & Mid(G, X, 1)
             For Y = 1 To TotalWords
-                Wordnumber = U(Y)
-                If ChosenWSN(Y) = X Then
+                Wordnumber = WordAt(Y)
+                If InsertAt(Y) = X Then
                     For Z = 1 To Len(Word(Wordnumber))
                         H = H & Mid(Word(Wordnumber), Z, 1)
                         ' Marks every letter of a spliced word except its last one, and the line
                         ' breaker below will not break at a marked position. This keeps a hidden
                         ' word on one row. Example: splicing "cat" when H has length 10 marks
                         ' positions 11 and 12, leaving 13 as a legal break.
-                        If Z <> Len(Word(Wordnumber)) Then ChosenX(Len(H)) = True
+                        If Z <> Len(Word(Wordnumber)) Then InWord(Len(H)) = True
                     Next
                 End If
             Next Y
         Next X
         frmWorksheetForm.ActivityBox.SelectedText = vbLf & vbLf
-        BR = False
+        BreakDue = False
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 16, FontStyle.Regular)
         frmWorksheetForm.ActivityBox.SelectionAlignment = HorizontalAlignment.Center
         For X = 1 To Len(H)
             frmWorksheetForm.ActivityBox.SelectedText = UCase(Mid(H, X, 1))
             ' A break is requested at every 40th letter. It waits, if needed, until the next
             ' unmarked position.
-            If X Mod 40 = 0 Then BR = True
-            If BR = True AndAlso ChosenX(X) = False Then
+            If X Mod 40 = 0 Then BreakDue = True
+            If BreakDue = True AndAlso InWord(X) = False Then
                 frmWorksheetForm.ActivityBox.SelectedText = vbLf
                 ' Font and alignment are reapplied after each break so the new paragraph keeps the
                 ' centred 16 pt style.
                 frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 16, FontStyle.Regular)
-                frmWorksheetForm.ActivityBox.SelectionAlignment = HorizontalAlignment.Center : BR = False
+                frmWorksheetForm.ActivityBox.SelectionAlignment = HorizontalAlignment.Center : BreakDue = False
             End If
         Next X
         frmWorksheetForm.ActivityBox.SelectedText = vbLf & vbLf
@@ -210,8 +210,8 @@ Public Class frmPleaseWait
             frmWorksheetForm.ActivityBox.SelectionFont = WSFont2
             frmWorksheetForm.ActivityBox.SelectedText = Trim(Str(X)) & ")   "
             G = ""
-            Dim NEEL As String
-            NEEL = ""
+            Dim KeyLine As String
+            KeyLine = ""
             Randomize()
             For Y = 1 To Len(H)
                 ' For each letter there is a 1 in 2 chance of a filler before it, 1 in 2 of one
@@ -221,21 +221,21 @@ Public Class frmPleaseWait
                     ' the real letters use.
                     Z = Int(26 * Rnd() + 1) + 1056
                     G = G & ChrW(Z)
-                    NEEL = NEEL & ChrW(507)
+                    KeyLine = KeyLine & ChrW(507)
                 End If
                 ' Letters are uppercased and mapped to Asc - 64 + 1056; for example "d" becomes D
                 ' = 68 and then 1060. Characters other than A..Z land outside 1057..1082.
                 G = G & ChrW(Asc(UCase(Mid(H, Y, 1))) - 64 + 1056)
                 ' The key keeps each real letter at the same index as in G, so the two lines match
                 ' character for character.
-                NEEL = NEEL & ChrW(Asc(UCase(Mid(H, Y, 1))) - 64 + 1056)
+                KeyLine = KeyLine & ChrW(Asc(UCase(Mid(H, Y, 1))) - 64 + 1056)
                 If Int(Rnd() * 2 + 1) = 1 Then
                     G = G & ChrW(Int(26 * Rnd() + 1) + 1056)
-                    NEEL = NEEL & ChrW(507)
+                    KeyLine = KeyLine & ChrW(507)
                 End If
                 If Int(Rnd() * 4 + 1) = 1 Then
                     G = G & ChrW(Int(26 * Rnd() + 1) + 1056)
-                    NEEL = NEEL & ChrW(507)
+                    KeyLine = KeyLine & ChrW(507)
                 End If
             Next Y
             frmWorksheetForm.ActivityBox.SelectionFont = WSFont
@@ -247,7 +247,7 @@ Public Class frmPleaseWait
             End If
             frmWorksheetForm.ActivityBox.SelectedText = vbLf
             frmWorksheetForm.AnswerBox.SelectionFont = WSFont
-            frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ")   " & NEEL & vbLf & vbLf
+            frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ")   " & KeyLine & vbLf & vbLf
         Next X
     End Sub
     ''' <summary>
@@ -433,20 +433,18 @@ Public Class frmPleaseWait
     ''' </summary>
     Private Sub MakeSpellingQuiz()
         Randomize()
-        Dim T As Integer
-        Dim BX(4) As String, BQ As Boolean, W, L, N As Integer
-        Dim DK(63) As Boolean
-        Dim F, H2 As Integer
+        Dim Rule As Integer
+        Dim Choices(4) As String, Repeated As Boolean, TabWidth, L, N As Integer
+        Dim NextRule, QuizStart As Integer
         ' The text length before the quiz, so the tab stops set at the end apply only to the quiz.
-        H2 = frmWorksheetForm.ActivityBox.TextLength
+        QuizStart = frmWorksheetForm.ActivityBox.TextLength
         FindBiggestWordNumber()
         For L = 1 To TotalWords
             GetWordNumber()
-            Array.Clear(DK, 0, DK.Length)
-            Array.Clear(BX, 0, BX.Length)
-            ' F is the next rule to try. Once a rule gives a usable misspelling, F moves past it,
-            ' so the distractors for one word come from different, later rules.
-            F = 1
+            Array.Clear(Choices, 0, Choices.Length)
+            ' Once a rule gives a usable misspelling, NextRule moves past it, so the distractors for
+            ' one word come from different, later rules.
+            NextRule = 1
             frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Bold)
             If WordsOnly = False Then
                 frmWorksheetForm.ActivityBox.SelectedText = "_____ " & Trim(Str(L)) & ") """ & Definition(Wordnumber) & """" & vbLf
@@ -459,38 +457,38 @@ Public Class frmPleaseWait
             Z = Int(4 * Rnd() + 1)
             For Y = 1 To 4
                 Select Case Y
-                    Case Z : BX(Y) = Word(Wordnumber)
+                    Case Z : Choices(Y) = Word(Wordnumber)
                     Case Else
                         CurrentWord = Word(Wordnumber)
-                        If F < 63 Then
-                            For T = F To 63
+                        If NextRule < 63 Then
+                            For Rule = NextRule To 63
                                 CurrentWord = Word(Wordnumber)
-                                GetNewSpelling(T)
+                                GetNewSpelling(Rule)
                                 ' A candidate is kept only if it differs from the real word and
                                 ' from every choice already placed in an earlier slot.
                                 If CurrentWord <> Word(Wordnumber) Then
-                                    BQ = False
+                                    Repeated = False
                                     If Y > 1 Then
                                         For N = Y - 1 To 1 Step -1
-                                            If CurrentWord = BX(N) Then BQ = True
+                                            If CurrentWord = Choices(N) Then Repeated = True
                                         Next N
                                     End If
-                                    If BQ = False Then F = T + 1 : Exit For
+                                    If Repeated = False Then NextRule = Rule + 1 : Exit For
                                 End If
-                            Next T
+                            Next Rule
                         End If
-                        ' No rule changed the word, so F is set to 63 to stop further rule
+                        ' No rule changed the word, so NextRule is set to 63 to stop further rule
                         ' searches for this item, and a random edit is made instead.
-                        If CurrentWord = Word(Wordnumber) Then F = 63 : ChangeSpelling(CurrentWord)
-                        BX(Y) = CurrentWord
+                        If CurrentWord = Word(Wordnumber) Then NextRule = 63 : ChangeSpelling(CurrentWord)
+                        Choices(Y) = CurrentWord
                 End Select
                 Select Case Y
-                    Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & BX(Y)
-                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & BX(Y)
+                    Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & Choices(Y)
+                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & Choices(Y)
                         If Len(Word(BiggestWordNumber)) > 15 Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
                         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
-                    Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & BX(Y)
-                    Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & BX(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
+                    Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & Choices(Y)
+                    Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & Choices(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
                 End Select
             Next Y
             Select Case Z
@@ -502,10 +500,10 @@ Public Class frmPleaseWait
             frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(L)) & ")  " & H & vbLf
         Next L
         ' Tab stops are sized from the longest word at 9 units per character plus 2. A 10-letter
-        ' longest word gives W = 108 and stops at 100, 208, 316 and 424.
-        W = (Len(Word(BiggestWordNumber)) + 2) * 9
-        frmWorksheetForm.ActivityBox.Select(H2, frmWorksheetForm.ActivityBox.TextLength - H2)
-        frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {100, 100 + W, 100 + W * 2, 100 + W * 3}
+        ' longest word gives TabWidth = 108 and stops at 100, 208, 316 and 424.
+        TabWidth = (Len(Word(BiggestWordNumber)) + 2) * 9
+        frmWorksheetForm.ActivityBox.Select(QuizStart, frmWorksheetForm.ActivityBox.TextLength - QuizStart)
+        frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {100, 100 + TabWidth, 100 + TabWidth * 2, 100 + TabWidth * 3}
     End Sub
     ''' <summary>
     ''' Blanks letters according to ClozeStyle: 1 keeps the first letter, 2 the first two, 3 the
@@ -720,17 +718,17 @@ Public Class frmPleaseWait
     ''' 21 pixels down.
     ''' </summary>
     Private Sub PictureBox2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox2.Paint
-        Dim target As Pen = New Pen(Color.LightSkyBlue, 1)
+        Dim GuidePen As Pen = New Pen(Color.LightSkyBlue, 1)
         Dim L As Integer = PictureBox2.Height * 0.05
-        e.Graphics.DrawLine(target, 0, L, PictureBox2.Width, L)
-        e.Graphics.DrawLine(target, 0, CInt(L + I * 0.6 - 3), PictureBox2.Width, CInt(L + I * 0.6 - 3))
-        Dim FFBD() As Single
-        ReDim FFBD(1)
+        e.Graphics.DrawLine(GuidePen, 0, L, PictureBox2.Width, L)
+        e.Graphics.DrawLine(GuidePen, 0, CInt(L + I * 0.6 - 3), PictureBox2.Width, CInt(L + I * 0.6 - 3))
+        Dim Dashes() As Single
+        ReDim Dashes(1)
         ' The dash pattern is 20 on and 10 off, in multiples of the 1-pixel pen width.
-        FFBD(0) = 20 : FFBD(1) = 10
-        Dim target2 As Pen = New Pen(Color.LightSkyBlue, 1)
-        target2.DashPattern = FFBD
-        e.Graphics.DrawLine(target2, 0, CInt(L + I * 0.3), PictureBox2.Width, CInt(L + I * 0.3))
+        Dashes(0) = 20 : Dashes(1) = 10
+        Dim DashPen As Pen = New Pen(Color.LightSkyBlue, 1)
+        DashPen.DashPattern = Dashes
+        e.Graphics.DrawLine(DashPen, 0, CInt(L + I * 0.3), PictureBox2.Width, CInt(L + I * 0.3))
         ' The trace copy of the word is drawn only with ShowTrace: light grey normally, yellow
         ' with UltraLight.
         If ShowTrace = True Then
@@ -895,12 +893,12 @@ Public Class frmPleaseWait
     ''' </summary>
     Private Sub MakeTrueFalse()
         Randomize()
-        Dim NTRUE As Boolean
+        Dim IsTrue As Boolean
         For X = 1 To TotalWords
             GetWordNumber()
-            NTRUE = Not (Int(Rnd() * 2) = 0)
+            IsTrue = Not (Int(Rnd() * 2) = 0)
             G = ""
-            Select Case NTRUE
+            Select Case IsTrue
                 Case True
                     G = "______ " & Trim(Str(X)) & ")  " & """" & Word(Wordnumber) & """ means " & Definition(Wordnumber)
                     frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
@@ -1100,16 +1098,14 @@ Public Class frmPleaseWait
     ''' </summary>
     Private Sub MakeQuiz()
         Randomize()
-        Dim W As Integer, BX(4) As String, T(1000) As Boolean
-        ReDim BX(4), T(1000)
-        Array.Clear(BX, 0, BX.Length)
+        Dim Other As Integer, Choices(4) As String, Offered(1000) As Boolean
         ' This is the text length before the quiz, so the tab stops set at the end apply only to
         ' the quiz lines.
-        Dim B As Integer = frmWorksheetForm.ActivityBox.TextLength
+        Dim QuizStart As Integer = frmWorksheetForm.ActivityBox.TextLength
         FindBiggestWordNumber()
         For X = 1 To TotalWords
             GetWordNumber()
-            Array.Clear(T, 0, T.Length)
+            Array.Clear(Offered, 0, Offered.Length)
             frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Bold)
             If ActivityOptions = "B" Then
                 frmWorksheetForm.ActivityBox.SelectedText = "_____ " & Trim(Str(X)) & ") """ & Definition(Wordnumber) & """" & vbLf
@@ -1121,22 +1117,22 @@ Public Class frmPleaseWait
             For Y = 1 To 4
                 Select Case Y
                     Case Z
-                        If ActivityOptions = "B" Then BX(Y) = Word(Wordnumber) Else BX(Y) = Definition(Wordnumber)
-                        T(Wordnumber) = True
+                        If ActivityOptions = "B" Then Choices(Y) = Word(Wordnumber) Else Choices(Y) = Definition(Wordnumber)
+                        Offered(Wordnumber) = True
                     Case Else
-                        W = Int(Rnd() * TotalWords + 1)
+                        Other = Int(Rnd() * TotalWords + 1)
                         ' Distractor picks skip the correct word and those already offered, which
                         ' needs TotalWords of at least 4.
-                        Do While T(W) = True Or W = Wordnumber : W = Int(Rnd() * TotalWords + 1) : Loop
-                        T(W) = True
-                        If ActivityOptions = "B" Then BX(Y) = Word(W) Else BX(Y) = Definition(W)
+                        Do While Offered(Other) = True Or Other = Wordnumber : Other = Int(Rnd() * TotalWords + 1) : Loop
+                        Offered(Other) = True
+                        If ActivityOptions = "B" Then Choices(Y) = Word(Other) Else Choices(Y) = Definition(Other)
                 End Select
                 Select Case Y
-                    Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & BX(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
-                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & BX(Y) : If Len(Word(BiggestWordNumber)) > 15 Or ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                    Case 1 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "A. " & Choices(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                    Case 2 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "B. " & Choices(Y) : If Len(Word(BiggestWordNumber)) > 15 Or ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
                         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
-                    Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & BX(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
-                    Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & BX(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
+                    Case 3 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "C. " & Choices(Y) : If ActivityOptions = "A" Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                    Case 4 : frmWorksheetForm.ActivityBox.SelectedText = vbTab & "D. " & Choices(Y) & vbLf & vbLf : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
                 End Select
             Next Y
             Select Case Z
@@ -1148,7 +1144,7 @@ Public Class frmPleaseWait
             frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ")  " & H & vbLf
         Next X
         Y = (Len(Word(BiggestWordNumber)) + 2) * 9
-        frmWorksheetForm.ActivityBox.Select(B, frmWorksheetForm.ActivityBox.TextLength - B)
+        frmWorksheetForm.ActivityBox.Select(QuizStart, frmWorksheetForm.ActivityBox.TextLength - QuizStart)
         frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {100, 100 + Y, 100 + Y * 2, 100 + Y * 3}
     End Sub
     ''' <summary>
@@ -1348,17 +1344,17 @@ Public Class frmPleaseWait
         frmWorksheetForm.Show() : Me.Close()
     End Sub
     ''' <summary>
-    ''' Applies misspelling rule RA (1..63) to CurrentWord and writes the result back to
+    ''' Applies misspelling Rule (1..63) to CurrentWord and writes the result back to
     ''' CurrentWord; if the pattern is absent, the word comes back unchanged. Matching is
     ''' case-sensitive, so only lowercase patterns are found. Rules 30 to 53 repeat most of the
     ''' earlier substitutions but search from the end. For example, "coffee" becomes "cophfee" under
     ''' rule 1 and "cofphee" under rule 30.
     ''' </summary>
-    Private Sub GetNewSpelling(ByVal RA As Integer)
+    Private Sub GetNewSpelling(ByVal Rule As Integer)
         Dim CTX As String
         Randomize()
         CTX = CurrentWord
-        Select Case RA
+        Select Case Rule
             Case 1
                 ' The loops use the shared X field, so a caller's X is overwritten.
                 For X = 1 To Len(CTX)
