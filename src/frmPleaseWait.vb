@@ -916,52 +916,53 @@ Public Class frmPleaseWait
     End Sub
     ''' <summary>
     ''' Definitions go on the left in GetWordNumber order, wrapped to 60 characters. Words go on the
-    ''' right in list order, one per output line, each with a letter label. WSN records which word
-    ''' each definition belongs to so the key can look up that word's label.
+    ''' right in list order, one per output line, each with a letter label. DefWord records which
+    ''' word each definition belongs to so the key can look up that word's label.
     ''' </summary>
     Private Sub MakeMatching()
         Randomize()
-        Dim WSN(), SP, HHH As Integer
-        Dim CTXCNT As Integer
-        Dim ACR(2000) As String
-        Dim YN As Boolean
-        Dim WSNWord() As String
-        Dim CLEN As Integer = 60
-        Dim M As String
-        ReDim WSN(TotalWords), WSNWord(TotalWords)
-        Array.Clear(ACR, 0, ACR.Length)
-        Array.Clear(WSNWord, 0, WSNWord.Length)
-        CTXCNT = 1
-        Array.Clear(WSN, 0, WSN.Length)
+        Dim DefWord(), BreakAt As Integer
+        Dim LineCount As Integer
+        Dim Lines(2000) As String
+        Dim FirstPiece As Boolean
+        Dim WordLabel() As String
+        Dim LineLength As Integer = 60
+        Dim Indent As String
+        ReDim DefWord(TotalWords), WordLabel(TotalWords)
+        Array.Clear(Lines, 0, Lines.Length)
+        Array.Clear(WordLabel, 0, WordLabel.Length)
+        LineCount = 1
+        Array.Clear(DefWord, 0, DefWord.Length)
         For X = 1 To TotalWords
             GetWordNumber()
             G = "_______" & Trim(Str(X)) & ")  " & Definition(Wordnumber)
-            WSN(X) = Wordnumber
+            DefWord(X) = Wordnumber
             If X < 10 Then
-                M = "                   "
+                Indent = "                   "
             Else
-                M = "                     "
+                Indent = "                     "
             End If
-            ' A line longer than CLEN is cut at the last space within its first 60 characters.
-            ' Continuation lines are indented with M, which is two spaces wider from item 10 on.
-            If Len(G) > CLEN Then
-                YN = True
-                Do While Len(G) > CLEN
-                    SP = Len(G.Substring(0, CLEN))
-                    Do While SP >= 1
-                        If Mid(G, SP, 1) = " " Then Exit Do
-                        SP = SP - 1
+            ' A line longer than LineLength is cut at the last space within its first 60 characters.
+            ' Continuation lines are indented with Indent, which is two spaces wider from item 10
+            ' on.
+            If Len(G) > LineLength Then
+                FirstPiece = True
+                Do While Len(G) > LineLength
+                    BreakAt = Len(G.Substring(0, LineLength))
+                    Do While BreakAt >= 1
+                        If Mid(G, BreakAt, 1) = " " Then Exit Do
+                        BreakAt = BreakAt - 1
                     Loop
-                    H = G.Substring(0, SP)
-                    G = G.Substring(SP, Len(G) - SP)
-                    If YN <> True Then H = M & H
-                    ' ACR holds display lines, not items, so a wrapped definition takes several
+                    H = G.Substring(0, BreakAt)
+                    G = G.Substring(BreakAt, Len(G) - BreakAt)
+                    If FirstPiece <> True Then H = Indent & H
+                    ' Lines holds display lines, not items, so a wrapped definition takes several
                     ' slots out of the 2000 available.
-                    YN = False : ACR(CTXCNT) = H : CTXCNT = CTXCNT + 1
+                    FirstPiece = False : Lines(LineCount) = H : LineCount = LineCount + 1
                 Loop
-                ACR(CTXCNT) = M & G : CTXCNT = CTXCNT + 1
+                Lines(LineCount) = Indent & G : LineCount = LineCount + 1
             Else
-                ACR(CTXCNT) = G : CTXCNT = CTXCNT + 1
+                Lines(LineCount) = G : LineCount = LineCount + 1
             End If
         Next X
         Y = Len(frmWorksheetForm.ActivityBox.Text)
@@ -969,7 +970,7 @@ Public Class frmPleaseWait
         Z = 1
         ' Words are attached by line number, not by definition. Line X gets Word(X) while X is at
         ' most TotalWords; lines past that carry only wrapped definition text.
-        For X = 1 To CTXCNT
+        For X = 1 To LineCount
             If X = 27 Then
                 Z = 1
             Else
@@ -977,29 +978,29 @@ Public Class frmPleaseWait
             End If
             If X \ 27 > 0 Then H = Chr(X \ 26 + 64)
             If X <= TotalWords Then
-                frmWorksheetForm.ActivityBox.SelectedText = ACR(X) & vbTab & H & Chr(64 + Z) & ") " & Word(X) & vbLf
+                frmWorksheetForm.ActivityBox.SelectedText = Lines(X) & vbTab & H & Chr(64 + Z) & ") " & Word(X) & vbLf
                 ' Short lists whose definitions did not wrap get a blank line between entries.
-                If CTXCNT = TotalWords + 1 And TotalWords < 20 Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
-                WSNWord(X) = H & Chr(64 + Z)
+                If LineCount = TotalWords + 1 And TotalWords < 20 Then frmWorksheetForm.ActivityBox.SelectedText = vbLf
+                WordLabel(X) = H & Chr(64 + Z)
             Else
-                frmWorksheetForm.ActivityBox.SelectedText = ACR(X) & vbLf
+                frmWorksheetForm.ActivityBox.SelectedText = Lines(X) & vbLf
             End If
             Z = Z + 1
         Next X
         For X = 1 To TotalWords
-            ' WSN(X) is the list index of the word for definition X, and WSNWord holds the label
-            ' printed beside that word.
-            frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ") " & WSNWord(WSN(X)) & vbLf
+            ' DefWord(X) is the list index of the word for definition X, and WordLabel holds the
+            ' label printed beside that word.
+            frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) & ") " & WordLabel(DefWord(X)) & vbLf
         Next X
         Z = Len(frmWorksheetForm.ActivityBox.Text)
         ' Y was the text length before the block, so the tab stop and font change apply only to
         ' the matching section. Fewer than 30 lines get a 500 tab stop at 14 pt; longer blocks get
         ' 420 at 12 pt.
         frmWorksheetForm.ActivityBox.Select(Y, Z - Y)
-        If CTXCNT < 30 Then
-            HHH = 500 : frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {HHH} : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Regular)
+        If LineCount < 30 Then
+            frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {500} : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Regular)
         Else
-            HHH = 420 : frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {HHH} : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
+            frmWorksheetForm.ActivityBox.SelectionTabs = New Integer() {420} : frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
         End If
     End Sub
     Private Sub MakeFillIn()
