@@ -1352,242 +1352,242 @@ Public Class frmPleaseWait
     ''' rule 1 and "cofphee" under rule 30.
     ''' </summary>
     Private Sub GetNewSpelling(ByVal Rule As Integer)
-        Dim CTX As String
+        Dim Spelling As String
         Randomize()
-        CTX = CurrentWord
+        Spelling = CurrentWord
         Select Case Rule
             Case 1
                 ' The loops use the shared X field, so a caller's X is overwritten.
-                For X = 1 To Len(CTX)
-                    If Mid(CTX, X, 1) = "f" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ph" & Right(CTX, Len(CTX) - X)
+                For X = 1 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "f" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ph" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ph"
+                            Spelling = Left(Spelling, X - 1) & "ph"
                             Exit For
                         End If
                     End If
                 Next X
             Case 2
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ph" Then
-                        If X < Len(CTX) - 1 Then
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ph" Then
+                        If X < Len(Spelling) - 1 Then
                             ' For a two-letter pattern at X, Left takes the letters before it and
                             ' Right the letters after it. Example: "graphic" has "ph" at X = 4,
                             ' giving "gra" & "f" & "ic" = "grafic".
-                            CTX = Left(CTX, X - 1) & "f" & Right(CTX, Len(CTX) - X - 1)
+                            Spelling = Left(Spelling, X - 1) & "f" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "f"
+                            Spelling = Left(Spelling, X - 1) & "f"
                             Exit For
                         End If
                     End If
                 Next X
             Case 3
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ck" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ck" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "k" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "k"
+                            Spelling = Left(Spelling, X - 1) & "k"
                             Exit For
                         End If
                     End If
                 Next X
             Case 4
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ck" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ck" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "c" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "c"
+                            Spelling = Left(Spelling, X - 1) & "c"
                             Exit For
                         End If
                     End If
                 Next X
             Case 5
-                For X = 1 To Len(CTX)
-                    If Mid(CTX, X, 1) = "k" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X)
+                For X = 1 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "k" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "c" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "c"
+                            Spelling = Left(Spelling, X - 1) & "c"
                             Exit For
                         End If
                     End If
                 Next X
             Case 6
                 ' Drops a final e only from words longer than two letters.
-                If Len(CTX) > 2 And Right(CTX, 1) = "e" Then CTX = Left(CTX, Len(CTX) - 1)
+                If Len(Spelling) > 2 And Right(Spelling, 1) = "e" Then Spelling = Left(Spelling, Len(Spelling) - 1)
             Case 7
-                For X = 1 To Len(CTX)
-                    If Mid(CTX, X, 1) = "o" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "u" & Right(CTX, Len(CTX) - X)
+                For X = 1 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "o" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "u" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "u"
+                            Spelling = Left(Spelling, X - 1) & "u"
                             Exit For
                         End If
                     End If
                 Next X
             Case 8
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ie" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ei" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ie" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ei" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ei"
+                            Spelling = Left(Spelling, X - 1) & "ei"
                             Exit For
                         End If
                     End If
                 Next X
             Case 9
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ei" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ie" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ei" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ie" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ie"
+                            Spelling = Left(Spelling, X - 1) & "ie"
                             Exit For
                         End If
                     End If
                 Next X
             Case 10
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 1) = Mid(CTX, X + 1, 1) Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X) & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 1) = Mid(Spelling, X + 1, 1) Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X) & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X)
+                            Spelling = Left(Spelling, X)
                             Exit For
                         End If
                     End If
                 Next X
             Case 11
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ai" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ia" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ai" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ia" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ia"
+                            Spelling = Left(Spelling, X - 1) & "ia"
                             Exit For
                         End If
                     End If
                 Next X
             Case 12
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ia" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ai" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ia" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ai" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ai"
+                            Spelling = Left(Spelling, X - 1) & "ai"
                             Exit For
                         End If
                     End If
                 Next X
             Case 13
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ou" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "uo" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ou" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "uo" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "uo"
+                            Spelling = Left(Spelling, X - 1) & "uo"
                             Exit For
                         End If
                     End If
                 Next X
             Case 14
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "uo" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "uo" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ou" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ou"
+                            Spelling = Left(Spelling, X - 1) & "ou"
                             Exit For
                         End If
                     End If
                 Next X
             Case 15
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "io" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "oi" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "io" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "oi" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "oi"
+                            Spelling = Left(Spelling, X - 1) & "oi"
                             Exit For
                         End If
                     End If
                 Next X
             Case 16
                 ' The scan starts at 2, so a leading y is never changed. A final y becomes "ie".
-                For X = 2 To Len(CTX)
-                    If Mid(CTX, X, 1) = "y" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "i" & Right(CTX, Len(CTX) - X)
+                For X = 2 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "y" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "i" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ie"
+                            Spelling = Left(Spelling, X - 1) & "ie"
                             Exit For
                         End If
                     End If
                 Next X
             Case 17
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ea" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ee" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ea" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ee" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ee"
+                            Spelling = Left(Spelling, X - 1) & "ee"
                             Exit For
                         End If
                     End If
                 Next X
             Case 18
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "au" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "au" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ou" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ou"
+                            Spelling = Left(Spelling, X - 1) & "ou"
                             Exit For
                         End If
                     End If
                 Next X
             Case 19
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ou" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "au" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ou" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "au" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "au"
+                            Spelling = Left(Spelling, X - 1) & "au"
                             Exit For
                         End If
                     End If
                 Next X
             Case 20
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ee" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ea" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ee" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ea" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ea"
+                            Spelling = Left(Spelling, X - 1) & "ea"
                             Exit For
                         End If
                     End If
@@ -1595,474 +1595,474 @@ Public Class frmPleaseWait
             Case 21
                 ' Doubling rules 21 to 23 start at the second letter, so the first letter is never
                 ' doubled.
-                For X = 2 To Len(CTX)
-                    If Mid(CTX, X, 1) = "n" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "nn" & Right(CTX, Len(CTX) - X)
+                For X = 2 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "n" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "nn" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "nn"
+                            Spelling = Left(Spelling, X - 1) & "nn"
                             Exit For
                         End If
                     End If
                 Next X
             Case 22
-                For X = 2 To Len(CTX)
-                    If Mid(CTX, X, 1) = "s" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ss" & Right(CTX, Len(CTX) - X)
+                For X = 2 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "s" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ss" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ss"
+                            Spelling = Left(Spelling, X - 1) & "ss"
                             Exit For
                         End If
                     End If
                 Next X
             Case 23
-                For X = 2 To Len(CTX)
-                    If Mid(CTX, X, 1) = "l" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ll" & Right(CTX, Len(CTX) - X)
+                For X = 2 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "l" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ll" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ll"
+                            Spelling = Left(Spelling, X - 1) & "ll"
                             Exit For
                         End If
                     End If
                 Next X
             Case 24
                 ' Rules 24 and 25 apply only to words longer than four letters that end in "tion".
-                If Len(CTX) > 4 And Right(CTX, 4) = "tion" Then CTX = Left(CTX, Len(CTX) - 4) & "shon"
+                If Len(Spelling) > 4 And Right(Spelling, 4) = "tion" Then Spelling = Left(Spelling, Len(Spelling) - 4) & "shon"
             Case 25
-                If Len(CTX) > 4 And Right(CTX, 4) = "tion" Then CTX = Left(CTX, Len(CTX) - 4) & "shen"
+                If Len(Spelling) > 4 And Right(Spelling, 4) = "tion" Then Spelling = Left(Spelling, Len(Spelling) - 4) & "shen"
             Case 26
-                If Len(CTX) > 2 And Right(CTX, 2) = "es" Then CTX = Left(CTX, Len(CTX) - 2) & "s"
+                If Len(Spelling) > 2 And Right(Spelling, 2) = "es" Then Spelling = Left(Spelling, Len(Spelling) - 2) & "s"
             Case 27
-                If Len(CTX) > 2 And Right(CTX, 1) = "s" Then CTX = Left(CTX, Len(CTX) - 1) & "es"
+                If Len(Spelling) > 2 And Right(Spelling, 1) = "s" Then Spelling = Left(Spelling, Len(Spelling) - 1) & "es"
             Case 28
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "cc" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ck" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "cc" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ck" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ck"
+                            Spelling = Left(Spelling, X - 1) & "ck"
                             Exit For
                         End If
                     End If
                 Next X
             Case 29
-                For X = 1 To Len(CTX)
-                    If Mid(CTX, X, 1) = "c" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X)
+                For X = 1 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "c" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "k" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "k"
+                            Spelling = Left(Spelling, X - 1) & "k"
                             Exit For
                         End If
                     End If
                 Next X
             Case 30
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "f" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ph" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "f" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ph" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ph"
+                            Spelling = Left(Spelling, X - 1) & "ph"
                             Exit For
                         End If
                     End If
                 Next X
             Case 31
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ph" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "f" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ph" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "f" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "f"
+                            Spelling = Left(Spelling, X - 1) & "f"
                             Exit For
                         End If
                     End If
                 Next X
             Case 32
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ck" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ck" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "k" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "k"
+                            Spelling = Left(Spelling, X - 1) & "k"
                             Exit For
                         End If
                     End If
                 Next X
             Case 33
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ck" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ck" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "c" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "c"
+                            Spelling = Left(Spelling, X - 1) & "c"
                             Exit For
                         End If
                     End If
                 Next X
             Case 34
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "k" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "c" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "k" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "c" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "c"
+                            Spelling = Left(Spelling, X - 1) & "c"
                             Exit For
                         End If
                     End If
                 Next X
             Case 35
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "o" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "u" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "o" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "u" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "u"
+                            Spelling = Left(Spelling, X - 1) & "u"
                             Exit For
                         End If
                     End If
                 Next X
             Case 36
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ie" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ei" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ie" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ei" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ei"
+                            Spelling = Left(Spelling, X - 1) & "ei"
                             Exit For
                         End If
                     End If
                 Next X
             Case 37
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ei" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ie" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ei" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ie" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ie"
+                            Spelling = Left(Spelling, X - 1) & "ie"
                             Exit For
                         End If
                     End If
                 Next X
             Case 38
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 1) = Mid(CTX, X + 1, 1) Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X) & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 1) = Mid(Spelling, X + 1, 1) Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X) & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X)
+                            Spelling = Left(Spelling, X)
                             Exit For
                         End If
                     End If
                 Next X
             Case 39
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ai" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ia" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ai" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ia" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ia"
+                            Spelling = Left(Spelling, X - 1) & "ia"
                             Exit For
                         End If
                     End If
                 Next X
             Case 40
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ia" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ai" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ia" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ai" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ai"
+                            Spelling = Left(Spelling, X - 1) & "ai"
                             Exit For
                         End If
                     End If
                 Next X
             Case 41
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ou" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "uo" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ou" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "uo" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "uo"
+                            Spelling = Left(Spelling, X - 1) & "uo"
                             Exit For
                         End If
                     End If
                 Next X
             Case 42
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "uo" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "uo" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ou" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ou"
+                            Spelling = Left(Spelling, X - 1) & "ou"
                             Exit For
                         End If
                     End If
                 Next X
             Case 43
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "io" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "oi" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "io" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "oi" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "oi"
+                            Spelling = Left(Spelling, X - 1) & "oi"
                             Exit For
                         End If
                     End If
                 Next X
             Case 44
-                For X = 2 To Len(CTX)
-                    If Mid(CTX, X, 1) = "y" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "i" & Right(CTX, Len(CTX) - X)
+                For X = 2 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "y" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "i" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ie"
+                            Spelling = Left(Spelling, X - 1) & "ie"
                             Exit For
                         End If
                     End If
                 Next X
             Case 45
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ea" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ee" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ea" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ee" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ee"
+                            Spelling = Left(Spelling, X - 1) & "ee"
                             Exit For
                         End If
                     End If
                 Next X
             Case 46
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "au" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ou" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "au" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ou" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ou"
+                            Spelling = Left(Spelling, X - 1) & "ou"
                             Exit For
                         End If
                     End If
                 Next X
             Case 47
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ou" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "au" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ou" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "au" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "au"
+                            Spelling = Left(Spelling, X - 1) & "au"
                             Exit For
                         End If
                     End If
                 Next X
             Case 48
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ee" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ea" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ee" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ea" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ea"
+                            Spelling = Left(Spelling, X - 1) & "ea"
                             Exit For
                         End If
                     End If
                 Next X
             Case 49
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "n" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "nn" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "n" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "nn" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "nn"
+                            Spelling = Left(Spelling, X - 1) & "nn"
                             Exit For
                         End If
                     End If
                 Next X
             Case 50
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "s" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ss" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "s" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ss" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ss"
+                            Spelling = Left(Spelling, X - 1) & "ss"
                             Exit For
                         End If
                     End If
                 Next X
             Case 51
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "l" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "ll" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "l" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "ll" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ll"
+                            Spelling = Left(Spelling, X - 1) & "ll"
                             Exit For
                         End If
                     End If
                 Next X
             Case 52
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "cc" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ck" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "cc" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ck" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ck"
+                            Spelling = Left(Spelling, X - 1) & "ck"
                             Exit For
                         End If
                     End If
                 Next X
             Case 53
-                For X = Len(CTX) To 1 Step -1
-                    If Mid(CTX, X, 1) = "c" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "k" & Right(CTX, Len(CTX) - X)
+                For X = Len(Spelling) To 1 Step -1
+                    If Mid(Spelling, X, 1) = "c" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "k" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "k"
+                            Spelling = Left(Spelling, X - 1) & "k"
                             Exit For
                         End If
                     End If
                 Next X
             Case 54
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "ce" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "se" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "ce" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "se" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "se"
+                            Spelling = Left(Spelling, X - 1) & "se"
                             Exit For
                         End If
                     End If
                 Next X
             Case 55
-                If Len(CTX) > 2 And Right(CTX, 1) = "y" Then CTX = Left(CTX, Len(CTX) - 1) & "ie"
+                If Len(Spelling) > 2 And Right(Spelling, 1) = "y" Then Spelling = Left(Spelling, Len(Spelling) - 1) & "ie"
             Case 56
-                For X = 1 To Len(CTX)
-                    If Mid(CTX, X, 1) = "x" Then
-                        If X < Len(CTX) Then
-                            CTX = Left(CTX, X - 1) & "cks" & Right(CTX, Len(CTX) - X)
+                For X = 1 To Len(Spelling)
+                    If Mid(Spelling, X, 1) = "x" Then
+                        If X < Len(Spelling) Then
+                            Spelling = Left(Spelling, X - 1) & "cks" & Right(Spelling, Len(Spelling) - X)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "cks"
+                            Spelling = Left(Spelling, X - 1) & "cks"
                             Exit For
                         End If
                     End If
                 Next X
             Case 57
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "wr" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "r" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "wr" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "r" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "r"
+                            Spelling = Left(Spelling, X - 1) & "r"
                             Exit For
                         End If
                     End If
                 Next X
             Case 58
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "gh" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "g" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "gh" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "g" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "g"
+                            Spelling = Left(Spelling, X - 1) & "g"
                             Exit For
                         End If
                     End If
                 Next X
             Case 59
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "gh" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "gh" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1)
+                            Spelling = Left(Spelling, X - 1)
                             Exit For
                         End If
                     End If
                 Next X
             Case 60
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "ou" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "ow" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "ou" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "ow" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "ow"
+                            Spelling = Left(Spelling, X - 1) & "ow"
                             Exit For
                         End If
                     End If
                 Next X
             Case 61
-                For X = 1 To Len(CTX) - 2
-                    If Mid(CTX, X, 3) = "sch" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "sc" & Right(CTX, Len(CTX) - X - 2)
+                For X = 1 To Len(Spelling) - 2
+                    If Mid(Spelling, X, 3) = "sch" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "sc" & Right(Spelling, Len(Spelling) - X - 2)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 3) & "sc"
+                            Spelling = Left(Spelling, X - 3) & "sc"
                             Exit For
                         End If
                     End If
                 Next X
             Case 62
-                For X = 1 To Len(CTX) - 1
-                    If Mid(CTX, X, 2) = "gn" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "n" & Right(CTX, Len(CTX) - X - 1)
+                For X = 1 To Len(Spelling) - 1
+                    If Mid(Spelling, X, 2) = "gn" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "n" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "n"
+                            Spelling = Left(Spelling, X - 1) & "n"
                             Exit For
                         End If
                     End If
                 Next X
             Case 63
-                For X = Len(CTX) - 1 To 1 Step -1
-                    If Mid(CTX, X, 2) = "qu" Then
-                        If X < Len(CTX) - 1 Then
-                            CTX = Left(CTX, X - 1) & "q" & Right(CTX, Len(CTX) - X - 1)
+                For X = Len(Spelling) - 1 To 1 Step -1
+                    If Mid(Spelling, X, 2) = "qu" Then
+                        If X < Len(Spelling) - 1 Then
+                            Spelling = Left(Spelling, X - 1) & "q" & Right(Spelling, Len(Spelling) - X - 1)
                             Exit For
                         Else
-                            CTX = Left(CTX, X - 1) & "q"
+                            Spelling = Left(Spelling, X - 1) & "q"
                             Exit For
                         End If
                     End If
                 Next X
         End Select
-        CurrentWord = CTX
+        CurrentWord = Spelling
     End Sub
     ''' <summary>
     ''' Makes one random edit to R and stores it in CurrentWord: 1 swaps two neighbouring letters, 2
