@@ -228,7 +228,7 @@ Module modCommonTasks
                     ' Column width grows with the longest word. For a longest word of 8 letters at
                     ' size 12, (8 + 2) * 11 = 110, and CInt(710 / 110) = 6 words per line.
                     TabLen = (Len(Word(BiggestWordNumber)) + 2) * (FontSz - 1)
-                    Z = CType(New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}, Integer())
+                    Z = New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}
                     S2 = CInt(710 / TabLen)
                     ' Remembers where the bank starts so that the later Select restyles only the
                     ' text added here.
@@ -330,7 +330,7 @@ Module modCommonTasks
                     Next
                     Y = Len(.ActivityBox.Text)
                     .ActivityBox.Select(S, Y - S)
-                    Z = CType(New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}, Integer())
+                    Z = New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}
                     .ActivityBox.SelectionTabs = Z
                     .ActivityBox.SelectionFont = New Font(PreferredFont, FontSz, FontStyle.Regular)
                 Case "C"
@@ -339,7 +339,7 @@ Module modCommonTasks
                     ' This uses FontSz - 3 instead of FontSz - 1, so the columns are narrower than
                     ' in option A.
                     TabLen = (Len(Word(BiggestWordNumber)) + 2) * (FontSz - 3)
-                    Z = CType(New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}, Integer())
+                    Z = New Integer() {TabLen, TabLen * 2, TabLen * 3, TabLen * 4, TabLen * 5, TabLen * 6}
                     S2 = CInt(710 / TabLen)
                     S = Len(.ActivityBox.Text)
                     Y = 1
@@ -625,11 +625,11 @@ Start:
                 Lttr = My.Application.Info.DirectoryPath & "\alpha\" & Trim(Mid(G, X, 1)) & "-sm.jpg"
             End If
             If My.Computer.FileSystem.FileExists(Lttr) Then
-                'Bitmap hasJPG = Make bitmap of letter file
-                Dim hasJPG As Bitmap = New Bitmap(Lttr.Replace("\", IO.Path.DirectorySeparatorChar))
+                'Make bitmap of letter file
+                Dim LetterPic As Bitmap = New Bitmap(Lttr.Replace("\", IO.Path.DirectorySeparatorChar))
                 ' The picture is pasted through the clipboard, so whatever the clipboard held
                 ' before is replaced.
-                System.Windows.Forms.Clipboard.SetDataObject(hasJPG)
+                System.Windows.Forms.Clipboard.SetDataObject(LetterPic)
                 Dim Format As Windows.Forms.DataFormats.Format = Windows.Forms.DataFormats.GetFormat(System.Windows.Forms.DataFormats.Bitmap)
                 frmWorksheetForm.ActivityBox.Paste(Format)
             Else
