@@ -16,20 +16,19 @@ Module modSnakeSearch
         Dim MoveX, MoveY As Integer
         Dim Letter As Integer
         Dim WordTemp(100, 100) As String
-        Dim PFilled(100, 100) As Boolean
+        Dim StartTried(100, 100) As Boolean
         Dim LLay, TLay As Integer
-        Dim Flipper As Boolean
+        Dim AllPlaced As Boolean
         Dim Tries As Integer
-        Dim ClipFont1 As Font
-        Dim YSpcl As Single
-        Dim ClipSize As Integer
+        Dim BoxFont As Font
+        Dim LetterSize As Integer
         Dim GridFont As Font
         Dim IsSquare As Boolean
         Dim D As Integer
         Dim KeyStart As Integer = frmWorksheetForm.AnswerBox.TextLength
 
-        Dim ii As Integer
-        Dim iii, RandomLetter As Integer
+        Dim ClearX As Integer
+        Dim ClearY, RandomLetter As Integer
         Dim isok As Boolean
 
 
@@ -49,17 +48,17 @@ Module modSnakeSearch
 
         ' Tries starts at 1, so at most nine whole attempts run before giving up.
         Do While Tries <> 10
-            Flipper = True
+            AllPlaced = True
             ' The key grids of a failed attempt are taken out again.
             frmWorksheetForm.AnswerBox.Select(KeyStart, frmWorksheetForm.AnswerBox.TextLength - KeyStart)
             frmWorksheetForm.AnswerBox.SelectedText = ""
             ' Blank cells hold a single space, and both placement and fill test for " ", not for
             ' an empty string.
-            For ii = 1 To PuzzleSizeX
-                For iii = 1 To PuzzleSizeY
-                    TempLetters(ii, iii) = " "
-                Next iii
-            Next ii
+            For ClearX = 1 To PuzzleSizeX
+                For ClearY = 1 To PuzzleSizeY
+                    TempLetters(ClearX, ClearY) = " "
+                Next ClearY
+            Next ClearX
             For X = 1 To PuzzleSizeX
                 For Y = 1 To PuzzleSizeY
                     ' The local WSShape hides the module array of the same name, so the shared
@@ -69,7 +68,7 @@ Module modSnakeSearch
                 Next Y
             Next X
             ' Each attempt starts with no word marked used.
-            WordUsed.Clear(WordUsed, 0, WordUsed.Length)
+            Array.Clear(WordUsed, 0, WordUsed.Length)
             For Letter = 1 To TotalWords
                 GetWordNumber()
                 isok = False
@@ -80,7 +79,7 @@ Module modSnakeSearch
 
 
                 Do
-                    Array.Clear(PFilled, 0, PFilled.Length)
+                    Array.Clear(StartTried, 0, StartTried.Length)
                     Array.Clear(WordTemp, 0, WordTemp.Length)
                     If LLay = 2 Then
                         If TLay = 1 Then
@@ -111,11 +110,11 @@ Module modSnakeSearch
                                 For Y = 1 To PuzzleSizeY
                                     MoveY = Int(Rnd() * PuzzleSizeY + 1)
                                     MoveX = Int(Rnd() * (PuzzleSizeX - Len(Word(Wordnumber))) + 1)
-                                    Do While PFilled(MoveX, MoveY) = True
+                                    Do While StartTried(MoveX, MoveY) = True
                                         MoveY = Int(Rnd() * PuzzleSizeY + 1)
                                         MoveX = Int(Rnd() * (PuzzleSizeX - Len(Word(Wordnumber))) + 1)
                                     Loop
-                                    PFilled(MoveX, MoveY) = True
+                                    StartTried(MoveX, MoveY) = True
                                     Select Case D
                                         Case 1
                                             xMod = -1
@@ -159,11 +158,11 @@ Module modSnakeSearch
                                 For X = 1 To PuzzleSizeX
                                     MoveY = Int(Rnd() * (PuzzleSizeY - Len(Word(Wordnumber))) + 1)
                                     MoveX = Int(Rnd() * PuzzleSizeX + 1)
-                                    Do While PFilled(MoveX, MoveY) = True
+                                    Do While StartTried(MoveX, MoveY) = True
                                         MoveY = Int(Rnd() * (PuzzleSizeY - Len(Word(Wordnumber))) + 1)
                                         MoveX = Int(Rnd() * PuzzleSizeX + 1)
                                     Loop
-                                    PFilled(MoveX, MoveY) = True
+                                    StartTried(MoveX, MoveY) = True
                                     Select Case D
                                         Case 1
                                             yMod = -1
@@ -227,12 +226,12 @@ Module modSnakeSearch
                     End With
                 Else
                     ' One word that fits in neither orientation abandons the whole attempt.
-                    Flipper = False
+                    AllPlaced = False
                     Exit For
                 End If
             Next Letter
 
-            If Flipper Then Exit Do
+            If AllPlaced Then Exit Do
             Tries = Tries + 1
             ' Each retry widens both sides by 10 while they are under 45 and 35, e.g. 12 by 12
             ' becomes 22, 32, 42, then 52 by 42. From the seventh attempt, lists over ten words
@@ -242,7 +241,7 @@ Module modSnakeSearch
             If PuzzleSizeX < 45 Then PuzzleSizeX = PuzzleSizeX + 10
             If PuzzleSizeY < 35 Then PuzzleSizeY = PuzzleSizeY + 10
         Loop
-        If Not Flipper Then
+        If Not AllPlaced Then
             MsgBox("Puzzle creation failed. Please try a bigger puzzle size or fewer words.")
             Failure = True
             frmTitle.Visible = True
@@ -269,17 +268,16 @@ Module modSnakeSearch
 
         ' The grid font shrinks as the grid widens, and the Double result is rounded to even on
         ' assignment, e.g. width 12 gives 17, 22 gives 14.5 and so 14, and 52 gives 7.
-        ClipSize = 20 - PuzzleSizeX / 4
+        LetterSize = 20 - PuzzleSizeX / 4
         ' pFC must already hold at least two families, since index 1 is used.
-        GridFont = New Font(pFC.Families(1).Name, ClipSize, FontStyle.Regular)
-        frmWorksheetForm.AnswerBox.SelectionFont = New Font("courier new", ClipSize, FontStyle.Regular)
+        GridFont = New Font(pFC.Families(1).Name, LetterSize, FontStyle.Regular)
+        frmWorksheetForm.AnswerBox.SelectionFont = New Font("courier new", LetterSize, FontStyle.Regular)
 
         G = ""
         H = ""
 
-        YSpcl = 1
-        ClipFont1 = New Font(pFC.Families(1).Name, ClipSize, FontStyle.Regular)
-        frmWorksheetForm.ActivityBox.SelectionFont = ClipFont1
+        BoxFont = New Font(pFC.Families(1).Name, LetterSize, FontStyle.Regular)
+        frmWorksheetForm.ActivityBox.SelectionFont = BoxFont
 
 
         If IsSquare Then
@@ -294,7 +292,7 @@ Module modSnakeSearch
         End If
         For Y = 1 To PuzzleSizeY
             If IsSquare Then
-                frmWorksheetForm.ActivityBox.SelectionFont = ClipFont1
+                frmWorksheetForm.ActivityBox.SelectionFont = BoxFont
                 frmWorksheetForm.ActivityBox.SelectedText = Chr(134)
             End If
             frmWorksheetForm.ActivityBox.SelectionFont = GridFont
@@ -335,14 +333,14 @@ Module modSnakeSearch
             frmWorksheetForm.ActivityBox.SelectedText = G
             G = ""
             If IsSquare Then
-                frmWorksheetForm.ActivityBox.SelectionFont = ClipFont1
+                frmWorksheetForm.ActivityBox.SelectionFont = BoxFont
                 frmWorksheetForm.ActivityBox.SelectedText = Chr(134)
             End If
             frmWorksheetForm.ActivityBox.SelectedText = vbLf
             H = H & vbLf
         Next Y
         If IsSquare Then
-            frmWorksheetForm.ActivityBox.SelectionFont = ClipFont1
+            frmWorksheetForm.ActivityBox.SelectionFont = BoxFont
             frmWorksheetForm.ActivityBox.SelectedText = Chr(182)
             For X = 1 To PuzzleSizeX
                 frmWorksheetForm.ActivityBox.SelectedText = Chr(176)
