@@ -17,9 +17,9 @@ Module modWordSearch
         Dim PuzzleGrid(100, 100) As String
         Dim LegalMove(100, 100) As Boolean
         Dim DirectionUsed(4) As Boolean
-        Dim Dir, StartX, StartY, Cntr As Integer
+        Dim Dir, StartX, StartY, Directions As Integer
         Dim Letter As Integer
-        Dim RowUsed(100), ColUsed(100) As Boolean
+        Dim ColumnTried(100), RowTried(100) As Boolean
         Dim LWord As Integer
         Dim Failure As Boolean
         Dim TryCounter As Integer
@@ -75,9 +75,9 @@ Module modWordSearch
 
                 GetWordNumber()
 
-                Array.Clear(RowUsed, 0, RowUsed.Length)
+                Array.Clear(ColumnTried, 0, ColumnTried.Length)
 
-                Array.Clear(ColUsed, 0, ColUsed.Length)
+                Array.Clear(RowTried, 0, RowTried.Length)
 
                 Array.Clear(DirectionUsed, 0, DirectionUsed.Length)
 
@@ -89,16 +89,16 @@ Module modWordSearch
 
                 If MakeEasy = True Then
 
-                    Cntr = 2
+                    Directions = 2
 
                 Else
 
-                    Cntr = 3
+                    Directions = 3
 
                 End If
 
 
-                For Group = 1 To Cntr
+                For Group = 1 To Directions
 
 
                     If MakeEasy = True Then
@@ -133,19 +133,19 @@ Calculate1:
 
                         Case 1
 
-                            Array.Clear(ColUsed, 0, ColUsed.Length)
+                            Array.Clear(RowTried, 0, RowTried.Length)
                             For Y = 1 To PuzzleSizeY
 
-                                Array.Clear(RowUsed, 0, RowUsed.Length)
+                                Array.Clear(ColumnTried, 0, ColumnTried.Length)
                                 StartY = CInt(Int(PuzzleSizeY * Rnd() + 1))
 
                                 ' Rerolls until an untried row comes up. This ends because the
                                 ' outer loop runs once per row, so an untried row always remains.
-                                Do Until ColUsed(StartY) = False
+                                Do Until RowTried(StartY) = False
                                     StartY = CInt(Int(PuzzleSizeY * Rnd() + 1))
                                 Loop
 
-                                ColUsed(StartY) = True
+                                RowTried(StartY) = True
 
                                 ' Starts run from 1 to PuzzleSizeX minus the word length, so 15
                                 ' columns and a five-letter word give starts 1 to 10. A word as
@@ -155,11 +155,11 @@ Calculate1:
 
                                     StartX = CInt(Int((PuzzleSizeX - Len(Word(Wordnumber))) * Rnd() + 1))
 
-                                    Do Until RowUsed(StartX) = False
+                                    Do Until ColumnTried(StartX) = False
                                         StartX = CInt(Int((PuzzleSizeX - Len(Word(Wordnumber))) * Rnd() + 1))
                                     Loop
 
-                                    RowUsed(StartX) = True
+                                    ColumnTried(StartX) = True
 
                                     For Z = 0 To Len(Word(Wordnumber)) - 1
 
@@ -210,29 +210,29 @@ Calculate1:
 
                         Case 2
 
-                            ' Here RowUsed marks tried columns and ColUsed marks tried starting
-                            ' rows; the arrays are reused with swapped roles.
-                            Array.Clear(RowUsed, 0, RowUsed.Length)
+                            ' Here StartY holds the column and StartX the starting row, so they
+                            ' index ColumnTried and RowTried.
+                            Array.Clear(ColumnTried, 0, ColumnTried.Length)
                             For X = 1 To PuzzleSizeX
 
-                                Array.Clear(ColUsed, 0, ColUsed.Length)
+                                Array.Clear(RowTried, 0, RowTried.Length)
                                 StartY = CInt(Int(PuzzleSizeX * Rnd() + 1))
 
-                                Do Until RowUsed(StartY) = False
+                                Do Until ColumnTried(StartY) = False
                                     StartY = CInt(Int(PuzzleSizeX * Rnd() + 1))
                                 Loop
 
-                                RowUsed(StartY) = True
+                                ColumnTried(StartY) = True
 
                                 For Y = 1 To PuzzleSizeY - Len(Word(Wordnumber))
 
                                     StartX = CInt(Int((PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
 
-                                    Do Until ColUsed(StartX) = False
+                                    Do Until RowTried(StartX) = False
                                         StartX = CInt(Int((PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
                                     Loop
 
-                                    ColUsed(StartX) = True
+                                    RowTried(StartX) = True
 
                                     For Z = 0 To Len(Word(Wordnumber)) - 1
 
@@ -281,32 +281,29 @@ Calculate1:
 
                         Case 3
 
-                            Array.Clear(ColUsed, 0, ColUsed.Length)
+                            Array.Clear(RowTried, 0, RowTried.Length)
                             For Y = 1 To PuzzleSizeY - Len(Word(Wordnumber))
 
-                                Array.Clear(RowUsed, 0, RowUsed.Length)
+                                Array.Clear(ColumnTried, 0, ColumnTried.Length)
                                 ' Diagonal words run down and to the right, so both the start row
                                 ' and the start column are limited by the word length.
-                                StartY = CInt(Int(Int(PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
+                                StartY = CInt(Int((PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
 
-                                Do Until ColUsed(StartY) = False
-                                    StartY = CInt(Int(Int(PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
+                                Do Until RowTried(StartY) = False
+                                    StartY = CInt(Int((PuzzleSizeY - Len(Word(Wordnumber))) * Rnd() + 1))
                                 Loop
 
-                                ColUsed(StartY) = True
-                                X = 1
+                                RowTried(StartY) = True
 
                                 For X = 1 To PuzzleSizeX - Len(Word(Wordnumber))
 
                                     StartX = CInt(Int((PuzzleSizeX - Len(Word(Wordnumber))) * Rnd() + 1))
 
-                                    Do Until RowUsed(StartX) = False
+                                    Do Until ColumnTried(StartX) = False
                                         StartX = CInt(Int((PuzzleSizeX - Len(Word(Wordnumber))) * Rnd() + 1))
                                     Loop
 
-                                    RowUsed(StartX) = True
-
-                                    Z = 0
+                                    ColumnTried(StartX) = True
 
                                     For Z = 0 To Len(Word(Wordnumber)) - 1
 
@@ -462,7 +459,6 @@ Calculate1:
 
         G = ""
         H = ""
-        Dim GenRandom As Single = 1
         Dim BoxFont As Font
 
         BoxFont = New Font(pFC.Families(1).Name, ltrSmall)
