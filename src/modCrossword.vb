@@ -6,7 +6,7 @@ Module modCrossword
     'CROSSWORD PUZZLE VARIABLES & SUBROUTINES
     Public WordPosition(2, 1000) As Integer, CLabel(51, 28) As Integer, CLetter(51, 28) As String
     Public HoldWord(1000) As String, HoldDef(1000) As String, CUncrossed(51, 28, 2) As Boolean
-    Private Marked(1000) As Boolean, CWidth, CHeight, LowestX, HighestX, LowestY, HighestY As Integer
+    Private Unplaced(1000) As Boolean, CWidth, CHeight, LowestX, HighestX, LowestY, HighestY As Integer
     Private TryTimes As Long, CurWordNum, TotalLetters, PuzzColor, WPos, WTry, YTry, XTry, CurClueNumber As Integer
     Private BigWord, Uncrossed, WordLimit As Integer
     Private TryOn, ItWorks As Boolean
@@ -32,7 +32,7 @@ LoopStart:
         '1st- clue number, 2nd-direction word is facing
         For x = 0 To CWidth : For y = 0 To CHeight : CLetter(x, y) = "" : CLabel(x, y) = 0 : Next : Next
         CurClueNumber = 1
-        For a = 1 To TotalWords : Marked(a) = True : Next 'Set all words to not placed in puzzle yet
+        For a = 1 To TotalWords : Unplaced(a) = True : Next 'Set all words to not placed in puzzle yet
         Call PutFirstWord() 'Call routine to put first word in the puzzle
         ' When every word is placed, GetCrossedWord finds no unplaced word and sets Failure, so
         ' this loop also ends on success. WordWon counts placed words, including the first.
@@ -76,19 +76,19 @@ LoopStart:
     ''' same width.
     ''' </summary>
     Private Sub PrintCrossword()
-        Dim bx, tx, cx, x, y As Integer, lx As String = "", TestBox As Graphics 'Variables specific to the clue size
+        Dim FontSize, TextWidth, Glyph, x, y As Integer, WidthText As String = "", TestBox As Graphics 'Variables specific to the clue size
         ' The width string is one character shorter than the number of columns, HighestX - LowestX
         ' + 1.
-        For x = 1 To HighestX - LowestX : lx = lx & "X" : Next 'Temp string variable for calculating width
+        For x = 1 To HighestX - LowestX : WidthText = WidthText & "X" : Next 'Temp string variable for calculating width
         TestBox = frmWorksheetForm.ActivityBox.CreateGraphics 'Create graph to calculate activitybox size
-        bx = 12 : SizeFont(bx) 'Start at 12-pt font, then increase to fit
-        tx = Int(TestBox.MeasureString(lx, WSFont).Width) 'Text size in points is not the actual screen size
+        FontSize = 12 : SizeFont(FontSize) 'Start at 12-pt font, then increase to fit
+        TextWidth = Int(TestBox.MeasureString(WidthText, WSFont).Width) 'Text size in points is not the actual screen size
         With frmWorksheetForm.ActivityBox 'needed to adjust the point size to current font
             ' The font grows in 2-point steps until the measured width passes 10/14 of the box
             ' width, for example 500 for a box 700 wide. The last size kept is the first one past
             ' that limit, and it never exceeds 62.
-            Do While tx <= Int(.Width * 10) / 14 And bx <= 60 'Don't let font get too big
-                bx = bx + 2 : SizeFont(bx) : tx = Int(TestBox.MeasureString(lx, WSFont).Width)
+            Do While TextWidth <= Int(.Width * 10) / 14 And FontSize <= 60 'Don't let font get too big
+                FontSize = FontSize + 2 : SizeFont(FontSize) : TextWidth = Int(TestBox.MeasureString(WidthText, WSFont).Width)
             Loop
         End With : TestBox.Dispose() 'Dispose of activity box object
         'Now, Print the puzzle
@@ -107,15 +107,15 @@ LoopStart:
                     ' 11 maps to &H38C, and each later range adds a larger offset, so some code
                     ' points are skipped between ranges.
                     Select Case CLabel(x, y)
-                        Case Is < 4 : cx = &H1FC + CLabel(x, y)
-                        Case Is < 11 : cx = &H380 + CLabel(x, y)
-                        Case Is = 11 : cx = &H38C
-                        Case Is < 32 : cx = &H382 + CLabel(x, y)
-                        Case Is < 73 : cx = &H383 + CLabel(x, y)
-                        Case Is < 85 : cx = &H3B8 + CLabel(x, y)
-                        Case Is < 90 : cx = &H3B9 + CLabel(x, y)
+                        Case Is < 4 : Glyph = &H1FC + CLabel(x, y)
+                        Case Is < 11 : Glyph = &H380 + CLabel(x, y)
+                        Case Is = 11 : Glyph = &H38C
+                        Case Is < 32 : Glyph = &H382 + CLabel(x, y)
+                        Case Is < 73 : Glyph = &H383 + CLabel(x, y)
+                        Case Is < 85 : Glyph = &H3B8 + CLabel(x, y)
+                        Case Is < 90 : Glyph = &H3B9 + CLabel(x, y)
                     End Select
-                    frmWorksheetForm.ActivityBox.SelectedText = ChrW(cx)
+                    frmWorksheetForm.ActivityBox.SelectedText = ChrW(Glyph)
                 End If
             Next x
             frmWorksheetForm.ActivityBox.SelectedText = vbLf
@@ -142,13 +142,13 @@ LoopStart:
         Call PrintCrosswordWordbank() 'Now, print the wordbank itself
     End Sub
     ''' <summary>
-    ''' Lists Across clues in column 1 of atemp and Down clues in column 2, then writes the two
+    ''' Lists Across clues in column 1 of ClueRows and Down clues in column 2, then writes the two
     ''' columns side by side separated by a tab. Across and Down always hold the next free row of
     ''' each column.
     ''' </summary>
     Private Sub PrintCrosswordWordbank()
-        Dim a, b, c, slen, BreakAt, tab, Direction As Integer, atemp(2000, 2) As String, dtext As String, stemp As Boolean, dline, fline As String
-        Dim tempspaces As Boolean, Across As Integer = 1, Down As Integer = 1
+        Dim a, b, c, BankStart, BreakAt, tab, Direction As Integer, ClueRows(2000, 2) As String, dtext As String, FirstLine As Boolean, dline, Indent As String
+        Dim ClueFound As Boolean, Across As Integer = 1, Down As Integer = 1
         'Print Definitions - print clue# then answer
         'Start with Across and then Down
         Const LineLength As Integer = 50 'Maximum characters on screen per line.
@@ -163,37 +163,37 @@ LoopStart:
         frmWorksheetForm.ActivityBox.SelectedText = ChrW(&H9) 'Tab number
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Underline Or FontStyle.Bold)
         frmWorksheetForm.ActivityBox.SelectedText = "Down:" & vbLf
-        slen = Len(frmWorksheetForm.ActivityBox.Text) 'Used to position start of select
+        BankStart = Len(frmWorksheetForm.ActivityBox.Text) 'Used to position start of select
         ' Clue numbers are never higher than the number of placed words, so stepping b up to
         ' WordLimit covers every clue.
         For b = 1 To WordLimit 'For all words
             ' The second pass exists because one clue number can label both an across word and a
             ' down word that start on the same cell.
             For c = 1 To 2 'Across then down
-                tempspaces = False
+                ClueFound = False
                 For a = 1 To WordLimit 'Determine if clue/word needs to be printed now
-                    If WordPosition(1, a) = b Then tempspaces = True : Exit For
+                    If WordPosition(1, a) = b Then ClueFound = True : Exit For
                 Next
                 ' No word carries number b, so the second pass is skipped as well.
-                If tempspaces = False Then Exit For 'end the loop if no clue exists
+                If ClueFound = False Then Exit For 'end the loop if no clue exists
                 Direction = WordPosition(2, a)
 
                 Select Case ActivityOptions 'Select based on current print option
                     Case "A" 'Students DO NOT have to guess the word, or the clue to find matches
                         dtext = Trim(Str(WordPosition(1, a))) & ") " & Word(a) 'Set the print line and column
                         Select Case Direction
-                            Case 1 : atemp(Across, 1) = dtext : Across = Across + 1
-                            Case 2 : atemp(Down, 2) = dtext : Down = Down + 1
+                            Case 1 : ClueRows(Across, 1) = dtext : Across = Across + 1
+                            Case 2 : ClueRows(Down, 2) = dtext : Down = Down + 1
                         End Select
                     Case "B" 'Students MUST match clue to word & vice versa
                         dtext = Trim(Str(WordPosition(1, a))) & ") " & Definition(a) 'Set the print line and column
                         ' The continuation indent lines wrapped text up under the text after "n) "
                         ' in the first line: five spaces for one-digit numbers, seven otherwise.
-                        If b < 10 Then fline = "     " Else fline = "       "
+                        If b < 10 Then Indent = "     " Else Indent = "       "
                         ' The test uses the definition alone, so a one-line clue can run past 50
                         ' characters by the length of its "n) " prefix.
                         If Len(Definition(a)) > LineLength Then
-                            stemp = True
+                            FirstLine = True
                             Do While Len(dtext) > LineLength
                                 ' The line breaks at the last space within the first 50
                                 ' characters, or after the 50th when there is none. That space
@@ -205,30 +205,30 @@ LoopStart:
                                 If BreakAt = 0 Then BreakAt = LineLength
                                 dline = Microsoft.VisualBasic.Left(dtext, BreakAt)
                                 dtext = dtext.Substring(BreakAt, Len(dtext) - BreakAt)
-                                If stemp = False Then dline = fline & dline
-                                stemp = False
+                                If FirstLine = False Then dline = Indent & dline
+                                FirstLine = False
                                 Select Case Direction
-                                    Case 1 : atemp(Across, 1) = dline : Across = Across + 1
-                                    Case 2 : atemp(Down, 2) = dline : Down = Down + 1
+                                    Case 1 : ClueRows(Across, 1) = dline : Across = Across + 1
+                                    Case 2 : ClueRows(Down, 2) = dline : Down = Down + 1
                                 End Select
                             Loop
                             Select Case Direction
-                                Case 1 : atemp(Across, 1) = fline & dtext : Across = Across + 1
-                                Case 2 : atemp(Down, 2) = fline & dtext : Down = Down + 1
+                                Case 1 : ClueRows(Across, 1) = Indent & dtext : Across = Across + 1
+                                Case 2 : ClueRows(Down, 2) = Indent & dtext : Down = Down + 1
                             End Select
                             GoTo NextPrint
                         Else 'Short definitions take only one line
                             Select Case Direction
-                                Case 1 : atemp(Across, 1) = dtext : Across = Across + 1
-                                Case 2 : atemp(Down, 2) = dtext : Down = Down + 1
+                                Case 1 : ClueRows(Across, 1) = dtext : Across = Across + 1
+                                Case 2 : ClueRows(Down, 2) = dtext : Down = Down + 1
                             End Select
                         End If
                     Case "C" 'Students MUST match clue to scrambled word & vice versa
                         CurrentWord = Word(a) : ShuffleMe(CurrentWord)
                         dtext = Trim(Str(WordPosition(1, a))) & ") " & CurrentWord 'Set the print line and column
                         Select Case Direction
-                            Case 1 : atemp(Across, 1) = dtext : Across = Across + 1
-                            Case 2 : atemp(Down, 2) = dtext : Down = Down + 1
+                            Case 1 : ClueRows(Across, 1) = dtext : Across = Across + 1
+                            Case 2 : ClueRows(Down, 2) = dtext : Down = Down + 1
                         End Select
                 End Select
 ' Clearing the number is what lets the second pass find the other word that shares this number. It
@@ -240,14 +240,14 @@ NextPrint:      WordPosition(1, a) = 0 'Mark this clue as printed
         ' Both counters point one row past their last entry, so this loop also writes one trailing
         ' row, which is empty.
         For a = 1 To Math.Max(Across, Down)
-            frmWorksheetForm.ActivityBox.SelectedText = atemp(a, 1) & vbTab & atemp(a, 2) & vbLf
+            frmWorksheetForm.ActivityBox.SelectedText = ClueRows(a, 1) & vbTab & ClueRows(a, 2) & vbLf
         Next a
 
         'Reselect the wordbank and apply the tab stop to it
         b = Len(frmWorksheetForm.ActivityBox.Text)
-        ' slen was taken right after the headings, so only the clue rows get the tab stop and the
-        ' 12-point font.
-        frmWorksheetForm.ActivityBox.Select(slen, b - slen)
+        ' BankStart was taken right after the headings, so only the clue rows get the tab stop and
+        ' the 12-point font.
+        frmWorksheetForm.ActivityBox.Select(BankStart, b - BankStart)
         frmWorksheetForm.ActivityBox.SelectionTabs = New Integer(0) {tab}
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
     End Sub
@@ -276,7 +276,7 @@ NextPrint:      WordPosition(1, a) = 0 'Mark this clue as printed
         If TryTimes > 10 Then BigWord = Int(Rnd() * WordLimit + 1) 'Generate at random
         'Now find the best position for the word
         StartX = Int((CWidth - Len(Word(BigWord))) / 2) : StartY = Int(CHeight / 4)
-        WordPosition(1, BigWord) = CurClueNumber : CurClueNumber = CurClueNumber + 1 : WordPosition(2, BigWord) = 1 : Marked(BigWord) = False
+        WordPosition(1, BigWord) = CurClueNumber : CurClueNumber = CurClueNumber + 1 : WordPosition(2, BigWord) = 1 : Unplaced(BigWord) = False
         CLabel(StartX, StartY) = 1
         For a = 1 To Len(Word(BigWord))
             CLetter(StartX + (a - 1), StartY) = Mid(Word(BigWord), a, 1)
@@ -284,72 +284,71 @@ NextPrint:      WordPosition(1, a) = 0 'Mark this clue as printed
         TotalLetters = Len(Word(BigWord))
     End Sub
     ''' <summary>
-    ''' Places one unplaced word crossing any filled cell and clears its Marked flag. If no word
+    ''' Places one unplaced word crossing any filled cell and clears its Unplaced flag. If no word
     ''' fits anywhere, it sets Failure instead.
     ''' </summary>
     Private Sub GetCrossedWord()
-        Dim tempy(CWidth, CHeight) As Boolean, CWord As String, Marked2(1000) As Boolean, CurLet2 As Integer, direct As Boolean
+        Dim CWord As String, Untested(1000) As Boolean, Candidate As Integer, direct As Boolean
         Dim a, b, c, x, y, z, h As Integer
         TryOn = False : Randomize() 'Initialize variables
         'Determine which direction to go
         If Int(Rnd() * 2 + 1) = 2 Then a = 1 : b = CHeight : c = 1 Else a = CHeight : b = 1 : c = -1
         For x = 1 To CWidth 'Go through all x's
             For y = a To b Step c 'Go through all y's in reverse depending on direction
-                If CLetter(x, y) = "" Then GoTo NextiGCW
+                If CLetter(x, y) = "" Then GoTo NextCell
                 CWord = CLetter(x, y) 'We have the letter to match (CWord)
-                For z = 1 To WordLimit : Marked2(z) = Marked(z) : Next 'Copy which words are still unplaced
+                For z = 1 To WordLimit : Untested(z) = Unplaced(z) : Next 'Copy which words are still unplaced
                 ' z only counts the iterations: there is one for each unplaced word, and each
-                ' iteration tests and clears one entry in Marked2. At least one untested word
+                ' iteration tests and clears one entry in Untested. At least one untested word
                 ' therefore remains whenever the search below starts, so that search ends.
                 For z = 1 To WordLimit
-                    If Marked(z) = True Then '.......this word is not placed
-                        CurLet2 = Int(Rnd() * 2 + 1) : If CurLet2 = 1 Then direct = True Else direct = False
-                        CurLet2 = Int(Rnd() * WordLimit + 1) 'Start with random word being tested
+                    If Unplaced(z) = True Then '.......this word is not placed
+                        Candidate = Int(Rnd() * 2 + 1) : If Candidate = 1 Then direct = True Else direct = False
+                        Candidate = Int(Rnd() * WordLimit + 1) 'Start with random word being tested
 ' Walks from the random start in a random direction. When it passes either end, it jumps to a new
 ' random start and reverses.
-NextjGCW:               If Marked2(CurLet2) = False Then 'Find one we haven't tested
+NextCandidate:          If Untested(Candidate) = False Then 'Find one we haven't tested
                             If direct = True Then  'This controls the sequential testing of unplaced words
-                                CurLet2 = CurLet2 - 1 : If CurLet2 < 1 Then CurLet2 = Int(Rnd() * WordLimit + 1) : direct = False
+                                Candidate = Candidate - 1 : If Candidate < 1 Then Candidate = Int(Rnd() * WordLimit + 1) : direct = False
                             Else
-                                CurLet2 = CurLet2 + 1 : If CurLet2 > WordLimit Then CurLet2 = Int(Rnd() * WordLimit + 1) : direct = True
+                                Candidate = Candidate + 1 : If Candidate > WordLimit Then Candidate = Int(Rnd() * WordLimit + 1) : direct = True
                             End If
-                            GoTo NextjGCW
+                            GoTo NextCandidate
                         End If
-                        Marked2(CurLet2) = False
-                        For h = 1 To Len(Word(CurLet2)) 'Find if the letter matches any of this word's letters
+                        Untested(Candidate) = False
+                        For h = 1 To Len(Word(Candidate)) 'Find if the letter matches any of this word's letters
                             ' Every position in the word that holds the cell's letter is tried as
                             ' the crossing point. The first placement that fits is kept.
-                            If Mid(Word(CurLet2), h, 1) = CWord Then 'When a match is found, try to place word here
-                                WTry = CurLet2 : WPos = h : XTry = x : YTry = y
+                            If Mid(Word(Candidate), h, 1) = CWord Then 'When a match is found, try to place word here
+                                WTry = Candidate : WPos = h : XTry = x : YTry = y
                                 Call TryAll() 'Call a subroutine to determine if the word will fit at x,y
-                                If ItWorks = True Then Marked(CurLet2) = False : Exit Sub
+                                If ItWorks = True Then Unplaced(Candidate) = False : Exit Sub
                             End If
                         Next
                     End If
                 Next
-NextiGCW:   Next
+NextCell:   Next
         Next
         Failure = True
     End Sub
     ''' <summary>
-    ''' Places word WTry across row YTry so that its letter at WPos sits on column XTry. CDown holds
-    ''' the letters before that point and CAcross the letters after it.
+    ''' Places word WTry across row YTry so that its letter at WPos sits on column XTry.
     ''' </summary>
     Private Sub TryAcross()
         'Set up some variables for checking if the word fits...Actually only 3 needed
-        Dim CWord2 As String = Word(WTry), CAcross As String, CDown As String
+        Dim CWord2 As String = Word(WTry), LettersAfter As String, LettersBefore As String
         Dim z, h, c As Integer
-        ' For example, with "PLANE", WPos = 3 and XTry = 10, CDown is "PL" and CAcross is "NE", so
-        ' the word covers columns 8 to 12.
-        CAcross = Microsoft.VisualBasic.Right(CWord2, Len(CWord2) - WPos)
-        CDown = Microsoft.VisualBasic.Left(CWord2, WPos - 1)
-        If XTry + Len(CAcross) > CWidth Or XTry - Len(CDown) < 1 Then Exit Sub 'See if it can even fit across
+        ' For example, with "PLANE", WPos = 3 and XTry = 10, LettersBefore is "PL" and LettersAfter
+        ' is "NE", so the word covers columns 8 to 12.
+        LettersAfter = Microsoft.VisualBasic.Right(CWord2, Len(CWord2) - WPos)
+        LettersBefore = Microsoft.VisualBasic.Left(CWord2, WPos - 1)
+        If XTry + Len(LettersAfter) > CWidth Or XTry - Len(LettersBefore) < 1 Then Exit Sub 'See if it can even fit across
         ' The cells just before and just after the word must be empty, or the word would run into
         ' another word and read as one longer word.
-        If XTry - Len(CDown) > 1 Then If CLetter(XTry - Len(CDown) - 1, YTry) <> "" Then Exit Sub 'Check from start to cross to make sure none other crosses
-        If XTry + Len(CAcross) < CWidth Then If CLetter(XTry + Len(CAcross) + 1, YTry) <> "" Then Exit Sub 'Check from cross to end to make sure none other crosses
+        If XTry - Len(LettersBefore) > 1 Then If CLetter(XTry - Len(LettersBefore) - 1, YTry) <> "" Then Exit Sub 'Check from start to cross to make sure none other crosses
+        If XTry + Len(LettersAfter) < CWidth Then If CLetter(XTry + Len(LettersAfter) + 1, YTry) <> "" Then Exit Sub 'Check from cross to end to make sure none other crosses
         z = 0 'Set cycle variable
-        For h = XTry - Len(CDown) To XTry + Len(CAcross) 'h is an incremental position marker
+        For h = XTry - Len(LettersBefore) To XTry + Len(LettersAfter) 'h is an incremental position marker
             z = z + 1 'z is a cycle counter (used in Mid function below)
             If CLetter(h, YTry) <> "" Then 'This section is necessary if the word cannot cross the current word at the given point
                 If CLetter(h, YTry) <> Mid(CWord2, z, 1) Then Exit Sub 'See if any letters mismatch
@@ -364,7 +363,7 @@ NextiGCW:   Next
         'Update all arrays
         ItWorks = True 'set this variable so program will place the letters requested
         z = 0
-        For h = XTry - Len(CDown) To XTry + Len(CAcross) 'Now place the letters in the word in the crossword puzzle
+        For h = XTry - Len(LettersBefore) To XTry + Len(LettersAfter) 'Now place the letters in the word in the crossword puzzle
             z = z + 1
             If CLetter(h, YTry) = "" Then
                 CLetter(h, YTry) = Mid(CWord2, z, 1) 'Insert the letter
@@ -384,11 +383,11 @@ NextiGCW:   Next
         WordPosition(2, WTry) = 1 'Update wordposition array
         ' The clue number goes on the start cell. That cell's existing number is reused if it has
         ' one, so numbers follow placement order, not reading order.
-        If CLabel(XTry - Len(CDown), YTry) <> 0 Then
-            WordPosition(1, WTry) = CLabel(XTry - Len(CDown), YTry)
+        If CLabel(XTry - Len(LettersBefore), YTry) <> 0 Then
+            WordPosition(1, WTry) = CLabel(XTry - Len(LettersBefore), YTry)
         Else
             WordPosition(1, WTry) = CurClueNumber
-            CLabel(XTry - Len(CDown), YTry) = CurClueNumber : CurClueNumber = CurClueNumber + 1
+            CLabel(XTry - Len(LettersBefore), YTry) = CurClueNumber : CurClueNumber = CurClueNumber + 1
         End If
     End Sub
     ''' <summary>
@@ -397,16 +396,16 @@ NextiGCW:   Next
     ''' </summary>
     Private Sub TryDown()
         'Set up some variables for checking if the word fits...Actually only 3 needed
-        Dim CWord2 As String = Word(WTry), CAcross As String, CDown As String
+        Dim CWord2 As String = Word(WTry), LettersAfter As String, LettersBefore As String
         Dim z, h, c As Integer
-        CAcross = Microsoft.VisualBasic.Right(CWord2, Len(CWord2) - WPos)
-        CDown = Microsoft.VisualBasic.Left(CWord2, WPos - 1)
+        LettersAfter = Microsoft.VisualBasic.Right(CWord2, Len(CWord2) - WPos)
+        LettersBefore = Microsoft.VisualBasic.Left(CWord2, WPos - 1)
         ' The down run must stay within rows 1 to CHeight.
-        If YTry + Len(CAcross) > CHeight Or YTry - Len(CDown) < 1 Then Exit Sub 'See if it can even fit down
-        If YTry - Len(CDown) > 1 Then If CLetter(XTry, YTry - Len(CDown) - 1) <> "" Then Exit Sub 'Check from start to cross to make sure none other crosses
-        If YTry + Len(CAcross) < CHeight Then If CLetter(XTry, YTry + Len(CAcross) + 1) <> "" Then Exit Sub 'Check from cross to end to make sure none other crosses
+        If YTry + Len(LettersAfter) > CHeight Or YTry - Len(LettersBefore) < 1 Then Exit Sub 'See if it can even fit down
+        If YTry - Len(LettersBefore) > 1 Then If CLetter(XTry, YTry - Len(LettersBefore) - 1) <> "" Then Exit Sub 'Check from start to cross to make sure none other crosses
+        If YTry + Len(LettersAfter) < CHeight Then If CLetter(XTry, YTry + Len(LettersAfter) + 1) <> "" Then Exit Sub 'Check from cross to end to make sure none other crosses
         z = 0 'Set cycle variable
-        For h = YTry - Len(CDown) To YTry + Len(CAcross) 'starting point to end point, h is helper
+        For h = YTry - Len(LettersBefore) To YTry + Len(LettersAfter) 'starting point to end point, h is helper
             z = z + 1
             If CLetter(XTry, h) <> "" Then 'This section is necessary if the word cannot cross the current word at the given point
                 If CLetter(XTry, h) <> Mid(CWord2, z, 1) Then Exit Sub 'See if any letters mismatch
@@ -418,7 +417,7 @@ NextiGCW:   Next
         'Update all arrays
         ItWorks = True
         z = 0
-        For h = YTry - Len(CDown) To YTry + Len(CAcross) 'Now place the letters in the word in the crossword puzzle
+        For h = YTry - Len(LettersBefore) To YTry + Len(LettersAfter) 'Now place the letters in the word in the crossword puzzle
             z = z + 1
             If CLetter(XTry, h) = "" Then
                 CLetter(XTry, h) = Mid(CWord2, z, 1) 'Insert the letter
@@ -436,11 +435,11 @@ NextiGCW:   Next
             End If
         Next
         WordPosition(2, WTry) = 2 ', which direction the word is facing
-        If CLabel(XTry, YTry - Len(CDown)) <> 0 Then
-            WordPosition(1, WTry) = CLabel(XTry, YTry - Len(CDown))
+        If CLabel(XTry, YTry - Len(LettersBefore)) <> 0 Then
+            WordPosition(1, WTry) = CLabel(XTry, YTry - Len(LettersBefore))
         Else
             WordPosition(1, WTry) = CurClueNumber
-            CLabel(XTry, YTry - Len(CDown)) = CurClueNumber : CurClueNumber = CurClueNumber + 1
+            CLabel(XTry, YTry - Len(LettersBefore)) = CurClueNumber : CurClueNumber = CurClueNumber + 1
         End If
     End Sub
     ''' <summary>
