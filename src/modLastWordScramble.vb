@@ -10,26 +10,26 @@ Module modLastWordScramble
   ''' </summary>
   Public Sub MakeLastWordScramble()
     Dim LetterUsed(50) As Boolean, PositionOfLetter(,) As Integer, TheAnswerLetters() As Integer
-    Dim WordUsedForAnswer() As Boolean, TempFont As Font, TempFont2 As Font, TempFont3 As Font, PlacedLetter As Integer, LongWords As Integer
-    Dim AnswerLetter(50) As Integer, N As Integer, FontSize As Integer, FontSize2 As Integer
+    Dim WordUsedForAnswer() As Boolean, AnsFont As Font, RegFont As Font, BoldAnsFont As Font, PlacedLetter As Integer, LongestWord As Integer
+    Dim AnswerWord(50) As Integer, N As Integer, FontSize As Integer, FontSize2 As Integer
     ' Fewer words get larger fonts. Up to 10 words use 22/14, 11 to 15 use 18/12, and 16 or more
     ' use 14/10.
     If TotalWords < 11 Then FontSize = 22 : FontSize2 = 14
     If TotalWords > 10 Then FontSize = 18 : FontSize2 = 12
     If TotalWords > 15 Then FontSize = 14 : FontSize2 = 10
-    TempFont = New Font(pFC.Families(1).Name, FontSize, FontStyle.Regular)
-    TempFont2 = New Font(PreferredFont, FontSize2, FontStyle.Regular)
-    TempFont3 = New Font(pFC.Families(1).Name, FontSize, FontStyle.Bold)
+    AnsFont = New Font(pFC.Families(1).Name, FontSize, FontStyle.Regular)
+    RegFont = New Font(PreferredFont, FontSize2, FontStyle.Regular)
+    BoldAnsFont = New Font(pFC.Families(1).Name, FontSize, FontStyle.Bold)
     Array.Clear(WordUsed, 0, WordUsed.Length)
-    LongWords = 1
+    LongestWord = 1
     For X = 2 To TotalWords
       ' Strict greater-than keeps the earliest word when lengths tie.
-      If Len(Word(X)) > Len(Word(LongWords)) Then LongWords = X
+      If Len(Word(X)) > Len(Word(LongestWord)) Then LongestWord = X
     Next X
-    TheAnswer = Word(LongWords)
+    TheAnswer = Word(LongestWord)
     Y = 1
     For X = 1 To TotalWords
-      If X <> LongWords Then
+      If X <> LongestWord Then
         WordsHold(Y) = Word(X)
         Y += 1
       End If
@@ -39,27 +39,27 @@ Module modLastWordScramble
     For X = 1 To TotalWords
       Word(X) = WordsHold(X)
     Next X
-    LongWords = 1
+    LongestWord = 1
     For X = 2 To TotalWords
-      If Len(Word(X)) > Len(Word(LongWords)) Then LongWords = X
+      If Len(Word(X)) > Len(Word(LongestWord)) Then LongestWord = X
     Next X
     ' The second dimension is sized to the longest clue word so every letter position fits. The
     ' first dimension is indexed by word number.
-    ReDim PositionOfLetter(50, Len(Word(LongWords)))
+    ReDim PositionOfLetter(50, Len(Word(LongestWord)))
     ReDim TheAnswerLetters(Len(TheAnswer))
     ReDim WordUsedForAnswer(TotalWords)
     Array.Clear(PositionOfLetter, 0, PositionOfLetter.Length)
     Array.Clear(TheAnswerLetters, 0, TheAnswerLetters.Length)
-    Array.Clear(AnswerLetter, 0, AnswerLetter.Length)
+    Array.Clear(AnswerWord, 0, AnswerWord.Length)
     Array.Clear(LetterUsed, 0, LetterUsed.Length)
-    frmWorksheetForm.ActivityBox.SelectionFont = TempFont2
-    frmWorksheetForm.AnswerBox.SelectionFont = TempFont2
+    frmWorksheetForm.ActivityBox.SelectionFont = RegFont
+    frmWorksheetForm.AnswerBox.SelectionFont = RegFont
     'the array is filled with wordnumbers, basically in order, thus creating our bank - the array will just be the words. they will be randomized later.
     For X = 1 To TotalWords
         GetWordNumber()
-        ' AnswerLetter(X) is the word number listed as item X, so the printed order follows this
+        ' AnswerWord(X) is the word number listed as item X, so the printed order follows this
         ' array.
-        AnswerLetter(X) = Wordnumber
+        AnswerWord(X) = Wordnumber
     Next X
 
     'scan answer, marked in answerletters
@@ -69,12 +69,12 @@ Module modLastWordScramble
     For X = 1 To Len(TheAnswer)
       G = UCase(Mid(TheAnswer, X, 1))
       For Y = 1 To TotalWords
-        If Not LetterUsed(AnswerLetter(Y)) Then
-          For Z = 1 To Len(Word(AnswerLetter(Y)))
-            If UCase(Mid(Word(AnswerLetter(Y)), Z, 1)) = G Then
-              PositionOfLetter(AnswerLetter(Y), Z) = PlacedLetter
+        If Not LetterUsed(AnswerWord(Y)) Then
+          For Z = 1 To Len(Word(AnswerWord(Y)))
+            If UCase(Mid(Word(AnswerWord(Y)), Z, 1)) = G Then
+              PositionOfLetter(AnswerWord(Y), Z) = PlacedLetter
               TheAnswerLetters(X) = PlacedLetter
-              LetterUsed(AnswerLetter(Y)) = 1
+              LetterUsed(AnswerWord(Y)) = 1
               PlacedLetter += 1
               GoTo LetterPlaced
             End If
@@ -94,9 +94,9 @@ LetterPlaced:
                     Y = Int(Rnd() * TotalWords + 1)
                 Loop
                 WordUsedForAnswer(Y) = 1
-                For Z = 1 To Len(Word(AnswerLetter(Y)))
-                    If UCase(Mid(Word(AnswerLetter(Y)), Z, 1)) = G Then
-                        PositionOfLetter(AnswerLetter(Y), Z) = PlacedLetter
+                For Z = 1 To Len(Word(AnswerWord(Y)))
+                    If UCase(Mid(Word(AnswerWord(Y)), Z, 1)) = G Then
+                        PositionOfLetter(AnswerWord(Y), Z) = PlacedLetter
                         TheAnswerLetters(X) = PlacedLetter
                         PlacedLetter += 1
                         GoTo LetterPlaced2
@@ -122,37 +122,37 @@ LetterPlaced2:
     Next X
 
     For W = 1 To TotalWords
-        Wordnumber = AnswerLetter(W)
-        frmWorksheetForm.ActivityBox.SelectionFont = TempFont2
+        Wordnumber = AnswerWord(W)
+        frmWorksheetForm.ActivityBox.SelectionFont = RegFont
         frmWorksheetForm.ActivityBox.SelectedText = Trim$(Str$(W)) + ") "
         CurrentWord = Word(Wordnumber)
         Do While CurrentWord = Word(Wordnumber)
             ShuffleMe(CurrentWord)
         Loop
         frmWorksheetForm.ActivityBox.SelectedText = CurrentWord + "    "
-        frmWorksheetForm.ActivityBox.SelectionFont = TempFont
+        frmWorksheetForm.ActivityBox.SelectionFont = AnsFont
         For X = 1 To Len(Word(Wordnumber))
             ' Marked positions use the bold box, and the regular font is restored after it.
             If PositionOfLetter(Wordnumber, X) = 0 Then
                 frmWorksheetForm.ActivityBox.SelectedText = "Ǽ"
             Else
-                frmWorksheetForm.ActivityBox.SelectionFont = TempFont3
+                frmWorksheetForm.ActivityBox.SelectionFont = BoldAnsFont
                 frmWorksheetForm.ActivityBox.SelectedText = "Г"
-                frmWorksheetForm.ActivityBox.SelectionFont = TempFont
+                frmWorksheetForm.ActivityBox.SelectionFont = AnsFont
             End If
         Next X
-        frmWorksheetForm.ActivityBox.SelectionFont = TempFont2
+        frmWorksheetForm.ActivityBox.SelectionFont = RegFont
         If ActivityNumber = 6 Then
             frmWorksheetForm.ActivityBox.SelectedText = " (" + Definition(Wordnumber) + ")" + vbLf + vbLf
         Else
             frmWorksheetForm.ActivityBox.SelectedText = vbLf + vbLf
         End If
-        frmWorksheetForm.AnswerBox.SelectionFont = TempFont2
+        frmWorksheetForm.AnswerBox.SelectionFont = RegFont
         frmWorksheetForm.AnswerBox.SelectedText = Trim$(Str$(W)) + ") " & Word(Wordnumber) + vbLf
     Next W
     frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
     frmWorksheetForm.ActivityBox.SelectedText = "The Last Word: " + vbLf
-    frmWorksheetForm.ActivityBox.SelectionFont = TempFont
+    frmWorksheetForm.ActivityBox.SelectionFont = AnsFont
     For X = 1 To Len(TheAnswer)
       If TheAnswerLetters(X) = 0 Then
         ' Unplaced letters are printed directly. A to Z shift into a run starting at 1057, so "C"

@@ -12,7 +12,7 @@ Module modRiddleSheet
         Dim AnswerWord(50) As Integer
         Dim Used(50) As Boolean
         Dim RegFont As Font
-        Dim LetterNumber(), ActivityFontSize, AnswerFontSize, PreviousWord, LetterPosition(,) As Integer
+        Dim LetterNumber(), ActivityFontSize, AnswerFontSize, LongestWord, LetterPosition(,) As Integer
         Dim LetterUsed() As Boolean
         Dim Counter As Integer
         Dim AnsFont As Font
@@ -33,15 +33,15 @@ Module modRiddleSheet
         AnsFont = New Font(pFC.Families(1).Name, ActivityFontSize, FontStyle.Regular)
         RegFont = New Font(PreferredFont, AnswerFontSize, FontStyle.Regular)
         Array.Clear(WordUsed, 0, WordUsed.Length)
-        PreviousWord = 1
+        LongestWord = 1
         ' Finds the longest word so the second dimension of LetterPosition fits every word; word
         ' numbers index the first dimension, which holds up to 50.
         For X = 2 To TotalWords
-            If Len(Word(X)) > Len(Word(PreviousWord)) Then
-                PreviousWord = X
+            If Len(Word(X)) > Len(Word(LongestWord)) Then
+                LongestWord = X
             End If
         Next
-        ReDim LetterPosition(50, Len(Word(PreviousWord)))
+        ReDim LetterPosition(50, Len(Word(LongestWord)))
         ReDim LetterNumber(Len(TheAnswer))
         ReDim LetterUsed(TotalWords)
         Array.Clear(LetterPosition, 0, LetterPosition.Length)
