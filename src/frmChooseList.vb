@@ -2,7 +2,7 @@ Imports System.IO
 
 
 Public Class frmChooseList
-    Dim ListLang(1000, 2) As String, LL As Integer, Startup As Boolean
+    Dim ListLang(1000, 2) As String, LangCount As Integer, Startup As Boolean
     Dim X As Integer, Y As Integer, Z As Integer, G As String, H As String
 
     Private Sub ChooseList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -121,14 +121,14 @@ Public Class frmChooseList
         For Me.Z = 0 To Me.lstTempHold.Items.Count - 1
             If Me.lstTempHold.Items.Item(Me.Z) = "<New List>" Then
                 G = Me.lstTempHold.Items.Item(Me.Z + 1)
-                ' A name such as "[S]Spanish" is split into tag "S" and name "Spanish". The name
-                ' is written back untagged so later lookups by name match. LL ends as the number
+                ' A name such as "[S]Spanish" is split into tag "S" and name "Spanish". The name is
+                ' written back untagged so later lookups by name match. LangCount ends as the number
                 ' of tagged lists.
                 If Len(G) > 4 AndAlso (G.Substring(0, 1) = "[" And G.Substring(2, 1) = "]") Then
-                    ListLang(Me.LL, 1) = G.Substring(1, 1)
+                    ListLang(Me.LangCount, 1) = G.Substring(1, 1)
                     G = G.Substring(3, Len(G) - 3)
-                    ListLang(Me.LL, 2) = G
-                    Me.LL += 1
+                    ListLang(Me.LangCount, 2) = G
+                    Me.LangCount += 1
                     Me.lstTempHold.Items.Item(Me.Z + 1) = G
                 End If
             End If
@@ -284,9 +284,9 @@ Public Class frmChooseList
         Array.Clear(Word, 0, Word.Length)
         Array.Clear(Definition, 0, Definition.Length)
 
-        ' LL is the first unused slot and still holds "-", so including it in the scan matches
-        ' nothing for a real name.
-        For X = 0 To LL
+        ' LangCount is the first unused slot and still holds "-", so including it in the scan
+        ' matches nothing for a real name.
+        For X = 0 To LangCount
             If ListLang(X, 2) = ListName Then
                 LangHold = ListLang(X, 1)
                 ' The dialog may change LangHold. Any value other than "E" swaps the columns
@@ -319,7 +319,7 @@ Public Class frmChooseList
             End If
             ' Whitespace-only lines drop the whole pair and the slot is reused; truly empty lines
             ' never reach lstTempHold.
-            If Trim(Me.lstTempHold.Items.Item(Z)) = "" = True Or Trim(Me.lstTempHold.Items.Item(Z + 1)) = "" Then
+            If Trim(Me.lstTempHold.Items.Item(Z)) = "" Or Trim(Me.lstTempHold.Items.Item(Z + 1)) = "" Then
                 X = X - 1
             Else
                 If Lang Then
@@ -367,7 +367,7 @@ Public Class frmChooseList
 
         If WordsOnly = True Then
             G = ""
-            Dim GetG As Boolean = True
+            Dim CanContinue As Boolean = True
             'This is a words only list - check if that's OK and give an explanation
             Select Case ActivityNumber
                 Case 4 'Study Guide
@@ -380,12 +380,12 @@ Public Class frmChooseList
                     G = "You have chosen a words-only list for your 'Dictionary Hunt' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 3 'Multiple Choice Quiz
                     G = "You have chosen a words-only list for your 'Multiple Choice Quiz'. " & _
                     "This activity requires definitions and cannot be created without " & _
                     "them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 37 'Word Search Puzzle
                     G = "You have chosen a words-only list for your Word Search Puzzle. " & _
                     "Note that you will only have the option of using the words or scrambled " & _
@@ -402,45 +402,45 @@ Public Class frmChooseList
                     G = "You have chosen a words-only list for your 'Scramble' Activity. " & _
                     "Note that you will not have the option of using the definition as a " & _
                     "hint if you continue."
-                Case 28 'Scrabble
-                Case 10 'Beat Meaning >0 Mult Choice Words
-                Case 39 'CWC
+                Case 28 'Write Sentences
+                Case 10 'Alphabetize
+                Case 39 'Class Word Chain
                     G = "You have chosen a words-only list for your 'Class Word Chain' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
-                Case 33 'Definition Fill-IN
+                    CanContinue = False
+                Case 33 'Fill-In Quiz
                     G = "You have chosen a words-only list for your 'Definition Fill-In' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 34 'Word Bank Quiz
                     G = "You have chosen a words-only list for your 'Word Bank Quiz'. " & _
                     "This activity requires definitions and cannot be created without " & _
                     "them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 32 'Matching Quiz
                     G = "You have chosen a words-only list for your 'Matching Quiz'. " & _
                     "This activity requires definitions and cannot be created without " & _
                     "them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 24 'True False Quiz
                     G = "You have chosen a words-only list for your 'True-False Quiz'. " & _
                     "This activity requires definitions and cannot be created without " & _
                     "them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 6 'Riddle Worksheet
                     G = "You have chosen a words-only list for your 'Riddle Worksheet' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity. " & _
                     "A good alternative would be a 'Scramble W/ Riddle Worksheet', which " & _
                     "does not require definitions."
-                    GetG = False
+                    CanContinue = False
                 Case 5 'Secret Code
                     G = "You have chosen a words-only list for your 'Secret Code' " & _
                     "Activity. Note that you will not have the option of using the definitions " & _
                     "if you continue."
-                Case 27 'Hangman
+                Case 27 'Scramble W/ Riddle
                 Case 13 'Bulletin Board Signs
                     G = "You have chosen a words-only list for your Bulletin Board Signs. " & _
                     "Note that you will not have the option of using the definitions " & _
@@ -457,7 +457,7 @@ Public Class frmChooseList
                     G = "You have chosen a words-only list for your Color-In Acitvity. " & _
                     "This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 18 'Handwriting Practice
                     G = "You have chosen a words-only list for your Handwriting Practice " & _
                     "Acitvity. Note that you will not have the option of using the definitions " & _
@@ -469,12 +469,12 @@ Public Class frmChooseList
                     G = "NOTE: You have chosen a words-only list for your Memory Game. " & _
                     "This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 25 'Ransom Notes
                     G = "You have chosen a words-only list for your 'Ransom Notes' " & _
                     "Activity. This activity requires definitions and cannot be created " & _
                     "without them. Please choose another word list or a different activity."
-                    GetG = False
+                    CanContinue = False
                 Case 16 'BlackOut
                     G = "You have chosen a words-only list for your Blackout Activity. " & _
                     "Note that you will not have the option of using the definitions " & _
@@ -491,7 +491,7 @@ Public Class frmChooseList
             If Trim(G) <> "" Then
                 MsgBox(G)
             End If
-            If Not GetG Then 'Don't clear definitions, this word list is not compatible with this activity
+            If Not CanContinue Then 'Don't clear definitions, this word list is not compatible with this activity
                 Exit Sub
             End If
             GiveDef = False

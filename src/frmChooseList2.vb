@@ -1,7 +1,7 @@
 Public Class frmChooseList2
 
     Private ListLang(1000, 2) As String
-    Private LL As Integer
+    Private LangCount As Integer
 
     Private Startup As Boolean
     Private X As Integer
@@ -123,10 +123,10 @@ Public Class frmChooseList2
                     ' kept in ListLang and the prefix is removed in lstTempHold, so later
                     ' comparisons use the bare name.
                     If G.Substring(0, 1) = "[" And G.Substring(2, 1) = "]" Then
-                        ListLang(LL, 1) = G.Substring(1, 1)
+                        ListLang(LangCount, 1) = G.Substring(1, 1)
                         G = G.Substring(3, Len(G) - 3)
-                        ListLang(LL, 2) = G
-                        LL = LL + 1
+                        ListLang(LangCount, 2) = G
+                        LangCount = LangCount + 1
                         lstTempHold.Items.Item(Z + 1) = G
                     End If 'Find if it has a letter in brackets
                 End If 'Make sure there's enough letters for it to have a letter
@@ -136,11 +136,10 @@ Public Class frmChooseList2
 
     Private Sub GetLists()
 
-        Dim stp As Integer, Change As Boolean
-        Dim Tot As Integer, hold As Single
+        Dim Cntr As Integer, Change As Boolean
+        Dim Tot As Integer, NumWords As Single
         Dim CurrentList As String
-        Dim modtest As Integer
-        Dim mytest As Boolean
+        Dim NoDefs As Boolean
 
         Tot = 0
         ListName = ""
@@ -161,58 +160,58 @@ Public Class frmChooseList2
                     ' The line just before this marker is the previous list's last definition.
                     ' "-----" there marks that list as words only.
                     If lstTempHold.Items.Item(Z - 1) = "-----" Then
-                        mytest = True
+                        NoDefs = True
                     Else
-                        mytest = False
+                        NoDefs = False
                     End If
                 End If
                 ' This little for loop updates the text presentation for the list of previously counted word lists
-                For modtest = 0 To lstTheLists.Items.Count - 1 Step 1
-                    If CurrentList = lstTheLists.Items.Item(modtest) Then
-                        If mytest = False Then
-                            lstTheLists.Items.Item(modtest) = lstTheLists.Items.Item(modtest) + " (" + Trim(Str(hold)) + " words)"
+                For Cntr = 0 To lstTheLists.Items.Count - 1
+                    If CurrentList = lstTheLists.Items.Item(Cntr) Then
+                        If NoDefs = False Then
+                            lstTheLists.Items.Item(Cntr) = lstTheLists.Items.Item(Cntr) + " (" + Trim(Str(NumWords)) + " words)"
                         Else
-                            lstTheLists.Items.Item(modtest) = lstTheLists.Items.Item(modtest) + " (" + Trim(Str(hold)) + " words- no definitions)"
+                            lstTheLists.Items.Item(Cntr) = lstTheLists.Items.Item(Cntr) + " (" + Trim(Str(NumWords)) + " words- no definitions)"
                         End If
                         Exit For
                     End If
                 Next
                 If Change = False Then
-                    Tot = Tot + hold
+                    Tot = Tot + NumWords
                     ' Counting starts at -0.5 so the list-name line after the marker adds back to
                     ' zero, and each word/definition pair then adds 1. For example, a name
                     ' followed by 3 words and 3 definitions gives -0.5 + 7 × 0.5 = 3.
-                    hold = -0.5
+                    NumWords = -0.5
                     CurrentList = ListName
                 End If
             Else
                 If Change = False Then
-                    hold = hold + 0.5
+                    NumWords = NumWords + 0.5
                 End If
             End If
         Next
 
         'This loop deals with the last list counted.
-        For stp = 0 To lstTheLists.Items.Count - 1
-            If CurrentList = lstTheLists.Items.Item(stp) Then
+        For Cntr = 0 To lstTheLists.Items.Count - 1
+            If CurrentList = lstTheLists.Items.Item(Cntr) Then
                 Exit For
             End If
-        Next stp
+        Next Cntr
         If lstTempHold.Items.Item(lstTempHold.Items.Count - 1) = "-----" Then
-            mytest = True
+            NoDefs = True
         Else
-            mytest = False
+            NoDefs = False
         End If
-        If stp > lstTheLists.Items.Count - 1 Then
+        If Cntr > lstTheLists.Items.Count - 1 Then
             MsgBox("Error-- List file corrupted. Please restore a backup.")
         End If
-        If Len(Trim(lstTheLists.Items.Item(stp))) > 0 Then
-            If mytest = False Then
-                lstTheLists.Items.Item(stp) = lstTheLists.Items.Item(stp) + " (" + Trim(Str(hold)) + " words)"
+        If Len(Trim(lstTheLists.Items.Item(Cntr))) > 0 Then
+            If NoDefs = False Then
+                lstTheLists.Items.Item(Cntr) = lstTheLists.Items.Item(Cntr) + " (" + Trim(Str(NumWords)) + " words)"
             Else
-                lstTheLists.Items.Item(stp) = lstTheLists.Items.Item(stp) + " (" + Trim(Str(hold)) + " words- no definitions)"
+                lstTheLists.Items.Item(Cntr) = lstTheLists.Items.Item(Cntr) + " (" + Trim(Str(NumWords)) + " words- no definitions)"
             End If
-            Tot = Tot + hold
+            Tot = Tot + NumWords
         End If
 
         Me.Text = "Choose a list: " + Str(Tot) + " words available in " + Str(lstTheLists.Items.Count) + " word lists."
@@ -238,7 +237,7 @@ Public Class frmChooseList2
         Array.Clear(Word, 0, Word.Length)
         Array.Clear(Definition, 0, Definition.Length)
 
-        For X = 0 To LL - 1
+        For X = 0 To LangCount - 1
             If ListLang(X, 2) = ListName Then
                 LangHold = ListLang(X, 1)
                 ' A language code of "E" is stored as an empty LangHold.
