@@ -15,10 +15,10 @@ Public Class frmCreateList1
         End If
         G = Trim(TextBox1.Text)
 
-        Dim TestIt1 As New System.IO.StreamReader(ListPath, System.Text.Encoding.Default)
+        Dim ListFile As New System.IO.StreamReader(ListPath, System.Text.Encoding.Default)
 
-        Do While TestIt1.Peek <> -1
-            H = TestIt1.ReadLine
+        Do While ListFile.Peek <> -1
+            H = ListFile.ReadLine
             ' A name may carry a tag like "[W]Animals"; Substring(3) drops "[W]", leaving
             ' "Animals".
             If H.Substring(0, 1) = "[" And Mid(H, 3, 1) = "]" Then
@@ -33,7 +33,7 @@ Public Class frmCreateList1
             End If
         Loop
 
-        TestIt1.Close()
+        ListFile.Close()
 
         If G = "" Then
             MsgBox("The list name you typed already exists. Please choose another name " & _
@@ -78,19 +78,19 @@ Public Class frmCreateList1
         LangHold = ""
 
         Array.Clear(FLCodes, 0, FLCodes.Length)
-        Dim Foo15 As New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\data\flcodelist.dat")
+        Dim CodeFile As New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\data\flcodelist.dat")
         ' The file holds three lines per language: code, display name, and a third line that is
         ' read and discarded. Starting at 1 keeps slot 0 for the prompt.
         X = 1
-        Do While Foo15.Peek <> -1
+        Do While CodeFile.Peek <> -1
             ' Grows the array when the file lists more than ten languages.
             If X > UBound(FLCodes) Then ReDim Preserve FLCodes(X)
-            FLCodes(X) = Foo15.ReadLine
-            LBox.Items.Add(Foo15.ReadLine)
-            G = Foo15.ReadLine
+            FLCodes(X) = CodeFile.ReadLine
+            LBox.Items.Add(CodeFile.ReadLine)
+            G = CodeFile.ReadLine
             X = X + 1
         Loop
-        Foo15.Close()
+        CodeFile.Close()
 
         LBox.SelectedIndex = 0
         TextBox1.Select()

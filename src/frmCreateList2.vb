@@ -273,14 +273,14 @@ ValidateList:
                 lstDataHold.Items.Add(DefHold.Items(X))
             Next
 
-            Dim sr As System.IO.StreamWriter
+            Dim sw As System.IO.StreamWriter
             ' False overwrites the file, so the whole list of lists is rewritten from lstDataHold.
-            sr = New System.IO.StreamWriter(ListPath, False, System.Text.Encoding.Default)
+            sw = New System.IO.StreamWriter(ListPath, False, System.Text.Encoding.Default)
 
             For X = 0 To lstDataHold.Items.Count - 1
-                sr.WriteLine(lstDataHold.Items(X))
+                sw.WriteLine(lstDataHold.Items(X))
             Next
-            sr.Close()
+            sw.Close()
 
             If Not CancelEdit Then
                 MsgBox("List Successfully Saved!")

@@ -38,22 +38,22 @@ Public Class frmCrosswordoptions1
     ''' rows are blank.
     ''' </summary>
     Private Sub ShowPreview()
-        Dim a As String = ""
-        Dim b As String = ChrW(CWBackground)
-        Dim c As String = ""
-        Dim d As Font
+        Dim MiddleRow As String = ""
+        Dim Background As String = ChrW(CWBackground)
+        Dim EdgeRow As String = ""
+        Dim PreviewFont As Font
         Dim i As Integer
 
         For i = 1 To 7
-            c = c + b
+            EdgeRow = EdgeRow + Background
         Next
 
-        a = b & "ǽǼǼǼǼ" & b
+        MiddleRow = Background & "ǽǼǼǼǼ" & Background
 
-        d = New Font(pFC.Families(1).Name, 40, FontStyle.Regular)
-        PreviewBox.Font = d
+        PreviewFont = New Font(pFC.Families(1).Name, 40, FontStyle.Regular)
+        PreviewBox.Font = PreviewFont
         PreviewBox.ForeColor = CWColor
-        PreviewBox.Text = c & vbCrLf & a & vbCrLf & c
+        PreviewBox.Text = EdgeRow & vbCrLf & MiddleRow & vbCrLf & EdgeRow
 
     End Sub
 
