@@ -1073,7 +1073,7 @@ Public Class frmPleaseWait
         ' lstAlphabetize has Sorted = True, so adding the words puts them in alphabetical order.
         ' Items is zero-based, hence X - 1.
         For X = 1 To TotalWords : lstAlphabetize.Items.Add(Word(X)) : Next X
-        For X = 1 To TotalWords : frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) + ") " + lstAlphabetize.Items(X - 1) + Chr(10) : Next X
+        For X = 1 To TotalWords : frmWorksheetForm.AnswerBox.SelectedText = Trim(Str(X)) + ") " + lstAlphabetize.Items(X - 1) + vbLf : Next X
     End Sub
     ''' <summary>
     ''' One writing line per word for a sentence, with no key.

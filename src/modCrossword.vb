@@ -160,7 +160,7 @@ LoopStart:
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Underline Or FontStyle.Bold)
         frmWorksheetForm.ActivityBox.SelectedText = "Across:"
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 12, FontStyle.Regular)
-        frmWorksheetForm.ActivityBox.SelectedText = ChrW(&H9) 'Tab number
+        frmWorksheetForm.ActivityBox.SelectedText = vbTab
         frmWorksheetForm.ActivityBox.SelectionFont = New Font(PreferredFont, 14, FontStyle.Underline Or FontStyle.Bold)
         frmWorksheetForm.ActivityBox.SelectedText = "Down:" & vbLf
         BankStart = Len(frmWorksheetForm.ActivityBox.Text) 'Used to position start of select

@@ -17,17 +17,16 @@ Module modFontinstall
   ''' </summary>
   Sub InstallFonts()
     Try
-      Dim tFileOrginal As String = My.Application.Info.DirectoryPath & "\data\fntAM2.ttf"
+      Dim tFileOriginal As String = My.Application.Info.DirectoryPath & "\data\fntAM2.ttf"
       Dim tFileNew As String = Environment.ExpandEnvironmentVariables("%WinDir%") & "\fonts\fntam2.ttf"
       ' Replaces the last three characters, so "fntAM2.ttf" becomes "fntAM2.FOT" next to the
       ' source file.
-      Dim tFileTemp As String = tFileOrginal.Substring(0, Len(tFileOrginal) - 3) & "FOT"
-      Dim cSource As New FileInfo(tFileOrginal)
+      Dim tFileTemp As String = tFileOriginal.Substring(0, Len(tFileOriginal) - 3) & "FOT"
+      Dim cSource As New FileInfo(tFileOriginal)
       Dim cFileNew As New FileInfo(tFileNew)
       ' An existing copy is kept, and the font is still added below.
       If cFileNew.Exists = False Then cSource.CopyTo(tFileNew)
       Dim lret As Integer = CreateScalableFontResource(0, tFileTemp, tFileNew, String.Empty)
-      Dim LastError As Integer = Marshal.GetLastWin32Error
       lret = AddFontResource(tFileNew)
       ' A result above zero means fonts were added. The broadcast tells open windows that the font
       ' list changed.
