@@ -221,7 +221,7 @@ Module modCommonTasks
                 FontSz = 8
             End If
             ' Activity 17 always uses size 10, whatever the word count.
-            If ActivityNumber = 17 Then FontSz = 10 'Exception for Pig Latin
+            If ActivityNumber = 17 Then FontSz = 10 'Exception for Color-In
             Select Case ActivityOptions
                 Case "A"
                     FindBiggestWordNumber()
