@@ -240,13 +240,16 @@ Public Class frmChooseList
         ' The last list has no marker after it, so its words-only state is read from the final
         ' line.
         If lstTempHold.Items.Item(lstTempHold.Items.Count - 1) = "-----" Then NoDefs = True Else NoDefs = False
-        ' Cntr runs past the end when OldList is not shown, as when the chosen folder names no
-        ' list in the file.
-        If Cntr > (lstTheLists.Items.Count - 1) Then
+        ' No list is shown when the chosen folder names no list in the file.
+        If lstTheLists.Items.Count = 0 Then
             MsgBox("No Lists Found")
             Exit Sub
         End If
-        If Len(Trim(lstTheLists.Items.Item(Cntr))) > 0 Then
+        ' Cntr runs past the end when OldList was already labelled at the marker of a later list
+        ' outside the folder; only its words are left to add.
+        If Cntr > (lstTheLists.Items.Count - 1) Then
+            TotalWords = TotalWords + NumWords
+        ElseIf Len(Trim(lstTheLists.Items.Item(Cntr))) > 0 Then
             If Not NoDefs Then
                 lstTheLists.Items.Item(Cntr) = lstTheLists.Items.Item(Cntr) & " (" & Trim(Str(NumWords)) & " words)"
             Else

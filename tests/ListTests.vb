@@ -252,6 +252,8 @@ Public Class ListTests
                    With Forms.frmChooseList
                        .cmbFolderList.SelectedIndex = .cmbFolderList.FindStringExact("Science")
                        Assert.Equal({"Earth Science (34 words)", "Math Words (25 words)"}, .lstTheLists.Items.Cast(Of String).ToArray())
+                       Assert.DoesNotContain("No Lists Found", Messages)
+                       Assert.Equal("Choose a list:  59 words available in  2 word lists.", .Text)
                    End With
                End Sub)
     End Sub
